@@ -5,6 +5,8 @@ Module ModuloMain
 
     Public Declare Function Shellexecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpsOp As String, ByVal lpszFile As String, ByVal lpszParams As String, ByVal LpszDir As String, ByVal FsShowCmd As Integer) As Integer
 	Public Declare Function GetDesktopWindow Lib "user32" () As Integer
+	Public Const SW_SHOWNORMAL As Integer = 1
+	Public Const SE_ERR_NOASSOC As Integer = 31
 
 	Public Const Nsezioni As Short = 300
 

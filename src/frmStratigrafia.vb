@@ -22,7 +22,7 @@ Private Sub frmStratigrafia_Activated(ByVal eventSender As System.Object, ByVal 
 	
 	
 	Private Sub cmdHelpCoesione_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelpCoesione.Click
-		frmHelpCoesione.ShowDialog()
+		frmHelpPonderali.ShowDialog()
 	End Sub
 	
 	
@@ -32,7 +32,7 @@ Private Sub frmStratigrafia_Activated(ByVal eventSender As System.Object, ByVal 
 	
 	
 	Private Sub cmdHelpAngolo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelpAngolo.Click
-		frmHelpAngolo.ShowDialog()
+		frmHelpPonderali.ShowDialog()
 	End Sub
 	
 	
