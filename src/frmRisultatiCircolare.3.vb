@@ -85,6 +85,7 @@ Partial Friend Class frmRisultatiCircolare
 
         'Stabilità 
         lblCoefficienteStabilità.Text = FormatNumber(CS, 3)
+        primapagina() : sezione01() : sezione02() : sezione03() : sezione04() : sezione05()
 
 Exit Sub
 
@@ -448,6 +449,7 @@ Err_cmdCalcolaCoefficiente_Click:
         'Ridisegna il grafico quando i controlli nell'area gráfica vengono rieseguiti
 
         Grafico.Refresh()
+        primapagina() : sezione01() : sezione02() : sezione03() : sezione04() : sezione05()
 
 Exit Sub
 

@@ -160,7 +160,7 @@ err_cmdImpostaStampante_Click:
         e.Graphics.RenderingOrigin = New System.Drawing.Point(leftMargin, topMargin)
         ' The logo is drawn 100 x 100 at the top-left margin; the text starts 80 units lower, so
         ' it overlaps the logo's lower part.
-        e.Graphics.DrawImage(Image.FromFile(My.Application.Info.DirectoryPath & "\pefs.bmp"), leftMargin, topMargin, 100, 100)
+        e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "pefs.bmp")), leftMargin, topMargin, 100, 100)
         line = LetturaFile.ReadLine
         e.Graphics.DrawString(line, fnt, Brushes.Black, leftMargin, yPos)
         yPos = CShort(yPos + fHt)
