@@ -41,6 +41,7 @@ Partial Class frmSplash
 		Me.Name = "frmSplash"
 		Me.ShowInTaskbar = False
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+		Me.TopMost = True
 		Me.ResumeLayout(False)
 	End Sub
 #End Region

@@ -1,0 +1,79 @@
+''' <summary>frmRisultatiCircolare: radius search, a typed radius, and the pages frmVisualizza and the report show.</summary>
+Public Class RisultatiCircolareTests
+
+    Private Shared Sub CircularSlope()
+        Flow.NewProject()
+        Flow.MainData(1, 2)
+        Flow.CircularSurface("600", "300", "11", "200", "200", "1000", "1000")
+        Flow.Layers({"0,0018", "30", "0,1"})
+    End Sub
+
+    Private Shared Function Shown() As String()
+        Return Ui.Run(Function() {Ui.Forms.frmRisultatiCircolare.txtRaggio.Text, Ui.Forms.frmRisultatiCircolare.lblCoefficienteStabilità.Text})
+    End Function
+
+    <Fact>
+    Public Sub EveryCalculationWritesItsPages()
+        CircularSlope()
+        ' The radius search ran when the form opened.
+        Dim found = Shown()
+        Assert.Contains("r = " & found(0) & "cm", Flow.Page("sezione03"))
+        Assert.Contains("TauR/TauE = " & found(1), Flow.Page("sezione05"))
+
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiCircolare
+                       .txtRaggio.Text = CStr(CInt(found(0)) + 100)
+                       .cmdCalcolaCoefficiente.PerformClick()
+                   End With
+               End Sub)
+        Dim typed = Shown()
+        Assert.Contains("r = " & typed(0) & "cm", Flow.Page("sezione03"))
+        Assert.Contains("TauR/TauE = " & typed(1), Flow.Page("sezione05"))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub RadiusBelowTheMinimumIsRefusedAndWritesNoPage()
+        CircularSlope()
+        File.Delete(Path.Combine(Flow.Folder, "sezione03.rtf"))
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiCircolare
+                       .txtRaggio.Text = "10"
+                       .cmdCalcolaCoefficiente.PerformClick()
+                   End With
+               End Sub)
+        Assert.StartsWith("Attenzione, il raggio scelto è minore del raggio minimo rm=", Assert.Single(Ui.Messages))
+        Assert.False(File.Exists(Path.Combine(Flow.Folder, "sezione03.rtf")))
+    End Sub
+
+    <Fact>
+    Public Sub VisualizzaShowsEachPage()
+        CircularSlope()
+        Dim shown As New List(Of String)
+        Ui.Expect(Sub(f)
+                      Dim view = DirectCast(f, PEFS2018.frmVisualizza)
+                      For Each button In {view._cmdSezione_0, view._cmdSezione_1, view._cmdSezione_2, view._cmdSezione_3, view._cmdSezione_4}
+                          button.PerformClick()
+                          shown.Add(view.RichTextBox.Text)
+                      Next
+                      view.cmdChiudi.PerformClick()
+                  End Sub)
+        Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdVisualizzaRisultati.PerformClick())
+        Dim pages = {"sezione01", "sezione02", "sezione03", "sezione04", "sezione05"}.Select(Function(p) Flow.Page(p).TrimStart(ChrW(&HFEFF)).Replace(vbCrLf, vbLf).TrimEnd()).ToList()
+        Assert.Equal(pages, shown.Select(Function(s) s.Replace(vbCrLf, vbLf).TrimEnd()).ToList())
+    End Sub
+
+    <Fact>
+    Public Sub ReportSaveWritesAllPages()
+        CircularSlope()
+        Dim report = Path.Combine(Path.GetTempPath(), "pefs-report.txt")
+        File.Delete(report)
+        Ui.Expect(Ui.ChooseFile(report))
+        Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdSalva.PerformClick())
+        Dim text = File.ReadAllText(report)
+        For Each name In {"primapagina", "sezione01", "sezione02", "sezione03", "sezione04", "sezione05"}
+            Assert.Contains(Flow.Page(name).TrimStart(ChrW(&HFEFF)).Trim(), text)
+        Next
+    End Sub
+End Class
