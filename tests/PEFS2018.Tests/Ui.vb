@@ -87,19 +87,26 @@ Public NotInheritable Class Ui
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse Not f.Visible OrElse handled.Contains(f) Then Continue For
             handled.Add(f)
+            ' A window shown again, as a default instance is, is answered again.
+            AddHandler f.VisibleChanged, Sub() If Not f.Visible Then handled.Remove(f)
             Dim text = TryCast(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f), String)
             If text IsNot Nothing Then Messages.Add(text)
             Dim todo As Action(Of Form) = Nothing
             SyncLock answers
                 If answers.Count > 0 Then todo = answers.Dequeue()
             End SyncLock
-            Try
-                If todo Is Nothing Then Throw New InvalidOperationException("no answer expected")
-                todo(f)
-            Catch ex As Exception
-                Messages.Add("unanswered " & f.Text & ": " & ex.Message)
-                f.DialogResult = DialogResult.Cancel
-            End Try
+            ' Answered after this Tick returns, so the timer goes on ticking for the windows the
+            ' answer itself opens.
+            Dim window = f
+            host.BeginInvoke(Sub()
+                                 Try
+                                     If todo Is Nothing Then Throw New InvalidOperationException("no answer expected")
+                                     todo(window)
+                                 Catch ex As Exception
+                                     Messages.Add("unanswered " & window.Text & ": " & ex.Message)
+                                     window.DialogResult = DialogResult.Cancel
+                                 End Try
+                             End Sub)
         Next
     End Sub
 
