@@ -254,7 +254,9 @@ err_cmdImpostaStampante_Click:
             If PrintPreviewDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' PrintPage runs again for this call after the preview has already rendered it, so
                 ' the handler must rebuild everything from the shared data on each run and keep no
-                ' state between runs.
+                ' state between runs. Mono's preview leaves its own print controller on the
+                ' document, which would send the pages back to the preview, not to the printer.
+                PrintDocument.PrintController = New System.Drawing.Printing.StandardPrintController()
                 PrintDocument.Print()
             End If
 

@@ -50,7 +50,8 @@ Public Module Flow
     ''' <summary>Types the text into the field and leaves it, so its Validating handler runs.</summary>
     Public Sub Type(ByVal field As TextBox, ByVal text As String)
         field.Text = text
-        field.FindForm().ValidateChildren()
+        Dim leave = GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        leave.Invoke(field, {New ComponentModel.CancelEventArgs()})
     End Sub
 
     ''' <summary>frmQualsiasi: n sections in a box MX x MZ, then OK.</summary>

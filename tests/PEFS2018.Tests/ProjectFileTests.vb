@@ -45,4 +45,25 @@ Public Class ProjectFileTests
         Assert.Equal(0.057F, PEFS2018.Kv, 4)
         Assert.Equal({"Vuoi salvare il file?"}, Ui.Messages)
     End Sub
+
+    <Fact>
+    Public Sub TheExampleOpensAndGivesItsSafetyFactor()
+        Flow.NewProject()
+        Ui.Expect(Ui.ChooseFile(Path.Combine(Flow.Folder, "progetti", "esempio.pef")))
+        Ui.Run(Sub() Ui.Forms.frmMDI.ApriToolStripButton.PerformClick())
+        Assert.Equal(11S, PEFS2018.n)
+        Assert.Equal(0.5F, PEFS2018.qq(3))
+
+        ' Dati principali, the surface and the layers keep the loaded values on OK.
+        Ui.Run(Sub()
+                   Ui.Forms.frmMDI.DatiPrincipali.PerformClick()
+                   Ui.Forms.frmDatiPrincipali.cmdOK.PerformClick()
+                   Ui.Forms.frmQualsiasi.cmdOK.PerformClick()
+               End Sub)
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Ui.Run(Sub() Ui.Forms.frmStratigrafia.cmdOK.PerformClick())
+        Flow.Calculate()
+        Assert.Equal("4,977", Flow.SafetyFactor())
+        Assert.Contains("FILE: esempio.pef", Flow.Page("primapagina"))
+    End Sub
 End Class
