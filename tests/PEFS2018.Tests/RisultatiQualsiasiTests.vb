@@ -92,4 +92,26 @@ Public Class RisultatiQualsiasiTests
         Assert.Equal({"Attenzione, l'angolo di attrito e la coesione non possono essere contemporaneamente nulli"}, Ui.Messages)
         Assert.False(PEFS2018.FaseCalcoloOK)
     End Sub
+
+    <Fact>
+    Public Sub DraggingThePendioMovesTheGroundOfTheNearestSection()
+        Flow.InfiniteSlope(1)
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiQualsiasi
+                       .optPendio.Checked = True
+                       ' The drawing shows the 1000 x 1000 box with a margin of 20 on each side.
+                       Dim scale = If(.Grafico.Width / .Grafico.Height > 1, 1040 / .Grafico.Height, 1040 / .Grafico.Width)
+                       Dim mouse = Sub(name As String, x As Integer, z As Integer)
+                                       Dim args As New MouseEventArgs(MouseButtons.Left, 1, CInt((x + 20) / scale), CInt((z + 20) / scale), 0)
+                                       GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.Grafico, {args})
+                                   End Sub
+                       mouse("OnMouseDown", 205, 100)
+                       mouse("OnMouseMove", 205, 60)
+                       mouse("OnMouseUp", 205, 60)
+                       Assert.Equal("3", .lblSezione.Text)
+                   End With
+               End Sub)
+        Assert.InRange(PEFS2018.za(3), 57.0F, 63.0F)
+        Assert.Equal(150.0F, PEFS2018.za(4))
+    End Sub
 End Class
