@@ -7,13 +7,25 @@ Partial Class frmSplash
 		'This call is required by the Windows Form Designer.
 		InitializeComponent()
 	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public WithEvents lblNome As System.Windows.Forms.Label
 	Public WithEvents lblVersione As System.Windows.Forms.Label
+	Friend WithEvents tmrPrimoPiano As System.Windows.Forms.Timer
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+		Me.components = New System.ComponentModel.Container()
 		Me.lblNome = New System.Windows.Forms.Label()
 		Me.lblVersione = New System.Windows.Forms.Label()
+		Me.tmrPrimoPiano = New System.Windows.Forms.Timer(Me.components)
 		Me.SuspendLayout()
 		'
 		'lblNome
@@ -31,6 +43,11 @@ Partial Class frmSplash
 		Me.lblVersione.Name = "lblVersione"
 		Me.lblVersione.Size = New System.Drawing.Size(376, 20)
 		Me.lblVersione.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		'
+		'tmrPrimoPiano
+		'
+		Me.tmrPrimoPiano.Enabled = True
+		Me.tmrPrimoPiano.Interval = 200
 		'
 		'frmSplash
 		'
