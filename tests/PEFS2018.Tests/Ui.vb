@@ -1,6 +1,5 @@
 Imports System.Threading
 
-
 ''' <summary>
 ''' Runs the program's forms on one UI thread, as the program does, and answers the modal windows
 ''' they open (message boxes, file and print dialogs) from a WinForms Timer.
@@ -63,7 +62,7 @@ Public NotInheritable Class Ui
         End SyncLock
     End Sub
 
-    ''' <summary>Presses the button whose DialogResult is the given one.</summary>
+    ''' <summary>Closes the window with the given result, as pressing that button does.</summary>
     Public Shared Function Press(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) f.DialogResult = result
     End Function
