@@ -44,6 +44,13 @@ Public Class ProjectFileTests
         Assert.Equal(0.114F, PEFS2018.Kh, 4)
         Assert.Equal(0.057F, PEFS2018.Kv, 4)
         Assert.Equal({"Vuoi salvare il file?"}, Ui.Messages)
+
+        ' File > Salva writes to the file just opened, with no dialog.
+        Ui.Run(Sub()
+                   PEFS2018.ag = 0.3
+                   Ui.Forms.frmMDI.SalvaToolStripMenuItem.PerformClick()
+               End Sub)
+        Assert.Matches("""ag\(accelerazione suolo A\):"" , +0?\.3\r?\n", File.ReadAllText(pef))
     End Sub
 
     <Fact>
