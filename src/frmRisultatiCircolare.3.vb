@@ -59,6 +59,7 @@ Partial Friend Class frmRisultatiCircolare
 
         'Calcola Stabilità
 
+        RicalcolaConci()
         CalcoloStabilità()
 
         'Coloring -label-
@@ -408,13 +409,17 @@ Err_cmdCalcolaCoefficiente_Click:
             ' stays above 100000.
             If j = 0 Then
                 ' The search stops at the first pass whose CS is higher than the previous one,
-                ' then steps raggio back 50 to the radius that gave the lower value.
+                ' then steps raggio back 50 to the radius that gave the lower value and computes
+                ' that radius again, so the circle, the slices and CS shown are its own.
                 If CSmin < CS Then
                     CSmin = CS
                     ' sezione is a Short, so this assignment overflows and jumps to the error
                     ' handler when the radius is above 32767.
                     sezione = raggio - 50
                     raggio = raggio - 50
+                    CalcoloCoordinateSuperficieCircolare()
+                    RicalcolaConci()
+                    CalcoloStabilità()
                     j = 1
                 Else
                     CSmin = CS

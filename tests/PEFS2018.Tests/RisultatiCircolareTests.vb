@@ -32,6 +32,43 @@ Public Class RisultatiCircolareTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    ''' <summary>L 800, H 400, three layers (tops at 0, 520 and 560 cm, the last ending at 600 cm) that hold every circle tried.</summary>
+    Private Shared Sub LayeredSlope()
+        Flow.NewProject()
+        Flow.MainData(1, 2)
+        Flow.CircularSurface("800", "400", "12", "100", "100", "1200", "800")
+        Flow.Layers({"0,0019", "30", "0,1"}, {"0,002", "35", "0,05"}, {"0,0021", "25", "0,2"})
+    End Sub
+
+    ''' <summary>Types the radius, presses CALCOLA and reads the factor shown.</summary>
+    Private Shared Function CalculateAt(ByVal radius As String) As String
+        Return Ui.Run(Function()
+                          With Ui.Forms.frmRisultatiCircolare
+                              .txtRaggio.Text = radius
+                              .cmdCalcolaCoefficiente.PerformClick()
+                              Return .lblCoefficienteStabilità.Text
+                          End With
+                      End Function)
+    End Function
+
+    <Fact>
+    Public Sub SearchShowsTheFactorOfTheRadiusItShows()
+        LayeredSlope()
+        Dim found = Shown()
+        Assert.Contains("TauR/TauE = " & found(1), Flow.Page("sezione05"))
+        Assert.Equal(found(1), CalculateAt(found(0)))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub CalculationTakesTheSlicesOfTheTypedCircle()
+        LayeredSlope()
+        Dim before = CalculateAt("590")
+        Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.avanti.PerformClick())
+        Assert.Equal(before, CalculateAt("590"))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
     <Fact>
     Public Sub RadiusBelowTheMinimumIsRefusedAndWritesNoPage()
         CircularSlope()
