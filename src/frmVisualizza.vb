@@ -9,10 +9,11 @@ Friend Class frmVisualizza
 	
 	
 	''' <summary>
-	''' Activated fires each time the form regains focus, so the general page and caption are
-	''' reloaded then, replacing any section on screen.
+	''' Activated fires each time the form regains focus, and Shown each time it opens (Mono raises
+	''' no Activated without a window manager), so the general page and caption are reloaded then,
+	''' replacing any section on screen.
 	''' </summary>
-	Private Sub frmVisualizza_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated
+	Private Sub frmVisualizza_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated, MyBase.Shown
 		RichTextBox.LoadFile(My.Application.Info.DirectoryPath & "\primapagina.rtf", RichTextBoxStreamType.PlainText)
 		Me.Text = "   Dati generali e indice delle varie sezioni."
 	End Sub

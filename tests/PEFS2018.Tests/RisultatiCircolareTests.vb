@@ -102,6 +102,23 @@ Public Class RisultatiCircolareTests
     End Sub
 
     <Fact>
+    Public Sub VisualizzaOpensOnTheGeneralPageEachTime()
+        CircularSlope()
+        Dim general = Flow.Page("primapagina").TrimStart(ChrW(&HFEFF)).Replace(vbCrLf, vbLf).TrimEnd()
+        For Each opening In {1, 2}
+            Dim shown As String = Nothing
+            Ui.Expect(Sub(f)
+                          Dim view = DirectCast(f, PEFS2018.frmVisualizza)
+                          shown = view.Text.Trim() & vbLf & view.RichTextBox.Text.Replace(vbCrLf, vbLf).TrimEnd()
+                          view._cmdSezione_4.PerformClick()
+                          view.cmdChiudi.PerformClick()
+                      End Sub)
+            Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdVisualizzaRisultati.PerformClick())
+            Assert.Equal("Dati generali e indice delle varie sezioni." & vbLf & general, shown)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ReportSaveWritesAllPages()
         CircularSlope()
         Dim report = Path.Combine(Path.GetTempPath(), "pefs-report.txt")
