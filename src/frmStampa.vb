@@ -251,6 +251,9 @@ err_cmdImpostaStampante_Click:
 
         Try
             PrintPreviewDialog.Document = Me.PrintDocument
+            For Each controllo As Control In PrintPreviewDialog.Controls
+                If TypeOf controllo Is ToolBar Then BarraAnteprima = controllo
+            Next
             If PrintPreviewDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' PrintPage runs again for this call after the preview has already rendered it, so
                 ' the handler must rebuild everything from the shared data on each run and keep no
@@ -267,6 +270,18 @@ err_cmdImpostaStampante_Click:
 
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono's print preview is a form holding a ToolBar whose print button, the first, prints
+    ''' nothing; Windows' preview has no ToolBar. Set again to the same bar, the handler stays
+    ''' hooked once.
+    ''' </summary>
+    Private WithEvents BarraAnteprima As ToolBar
+
+    Private Sub BarraAnteprima_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs) Handles BarraAnteprima.ButtonClick
+        ' Closes the preview with OK, so the drawing is printed as Windows' print button does.
+        If e.Button Is BarraAnteprima.Buttons(0) Then PrintPreviewDialog.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub PrintDocument_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument.PrintPage

@@ -31,8 +31,11 @@ Public Class PrintTests
                       form.cmdChiudi.PerformClick()
                   End Sub)
         Ui.Expect(Ui.Press(DialogResult.OK))
-        ' The preview of the drawing, closed with OK.
-        Ui.Expect(Ui.Press(DialogResult.OK))
+        ' The preview of the drawing: its print button, the first of its ToolBar, clicked.
+        Ui.Expect(Sub(f)
+                      Dim bar = f.Controls.OfType(Of ToolBar)().First()
+                      GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+                  End Sub)
         Ui.Run(Sub() Ui.Forms.frmMDI.StampaToolStripMenuItem.PerformClick())
         Assert.Empty(Ui.Messages)
 
@@ -40,7 +43,7 @@ Public Class PrintTests
         Assert.Contains("PEFS/VER.3.0/2019/PENDII E FRONTI DI SCAVO", text)
         Assert.Contains("R I S U L T A T I", text)
         Assert.Contains("TauR/TauE = 1,155", text)
-        Assert.Contains("Z 1000", text)
+        Assert.Contains("Valori di calcolo", text)
         Assert.Equal(3, Directory.GetFiles(Printed, "*.pdf").Length)
     End Sub
 End Class
