@@ -192,6 +192,9 @@ Partial Class frmCercaComune
 		'
 		Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
 		Me.ToolStripTextBox1.Size = New System.Drawing.Size(100, 25)
+		' Mono draws an empty tool strip text box 1 px wide, whatever its Size, until the hosted
+		' TextBox has a MinimumSize.
+		Me.ToolStripTextBox1.TextBox.MinimumSize = Me.ToolStripTextBox1.Size
 		'
 		'ToolStripButton1
 		'
