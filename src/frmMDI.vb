@@ -21,6 +21,14 @@ Friend Class frmMDI
         EsciToolStripMenuItem_Click(EsciToolStripMenuItem, New System.EventArgs())
     End Sub
 
+    ''' <summary>
+    ''' The program starts with no project open, in the state File > Chiudi leaves.
+    ''' </summary>
+    Private Sub frmMDI_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        Nuova = True
+        CancellaDati()
+    End Sub
+
     Private Sub NuovoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripMenuItem.Click
         ' Open data windows are closed before the data is cleared so none keeps showing the old
         ' project.

@@ -21,6 +21,31 @@ Public Class MdiTests
     End Sub
 
     <Fact>
+    Public Sub TheStartHoldsANewProject()
+        ' An opened project fills the shared data, then the main window is made again and shown,
+        ' as the program's start shows it.
+        Flow.NewProject()
+        Ui.Expect(Ui.ChooseFile(Path.Combine(Flow.Folder, "progetti", "esempio.pef")))
+        Ui.Run(Sub() Ui.Forms.frmMDI.ApriToolStripMenuItem.PerformClick())
+        Ui.Run(Sub()
+                   Ui.Forms.frmMDI.ChiudiFinestre.PerformClick()
+                   Ui.Forms.frmMDI = Nothing
+                   Ui.Forms.frmMDI.Show()
+                   Ui.Forms.frmMDI.DatiPrincipaliToolStripMenuItem.PerformClick()
+               End Sub)
+        Ui.Run(Sub()
+                   With Ui.Forms.frmDatiPrincipali
+                       Assert.Equal({"1", "A", "1 - Fellenius"}, {.txtZonaSismica.Text, .cboCategoria.Text, .cboMetodo.Text})
+                       Assert.True(.optQualsiasi.Checked)
+                   End With
+               End Sub)
+        ' frmQualsiasi generates the slope of a new project: the last section's za is a fifth of the box.
+        Flow.MainData(2, 1)
+        Flow.AnySurface(10, 1000, 1000)
+        Assert.Equal(200.0F, PEFS2018.za(10))
+    End Sub
+
+    <Fact>
     Public Sub DatiProgettoStoresTheSixFields()
         Flow.NewProject()
         Ui.Run(Sub()
