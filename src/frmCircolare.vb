@@ -58,9 +58,10 @@ Friend Class frmCircolare
 
         End If
 
-        ' Re-checks the values just read, which updates the state of OK before the soil-layer form
-        ' opens.
+        ' Re-checks the values just read, which updates the state of OK; the soil-layer form opens
+        ' only when OK stays enabled.
         Call ControlloDati()
+        If Not cmdOK.Enabled Then Exit Sub
 
         frmStratigrafia.Show()
         frmStratigrafia.BringToFront()
@@ -79,14 +80,16 @@ Friend Class frmCircolare
             cmdOK.Enabled = False
         Else
             ErrorProvider.SetError(txtLunghezza, "")
-            ' On an out-of-range value the shared value keeps its previous content; e.Cancel is
-            ' not set, so the field is reselected and refocused to bring the user back.
+            ' On an out-of-range value the shared value keeps its previous content and OK is
+            ' disabled; e.Cancel is not set, so the field is reselected and refocused to bring the
+            ' user back.
             If CSng(txtLunghezza.Text) > 100000 Then
                 MsgBox("Attenzione, la lunghezza orizzontale del pendio non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
                 With txtLunghezza
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 lp = CSng(txtLunghezza.Text)
                 Call ControlloDati()
@@ -113,6 +116,7 @@ Friend Class frmCircolare
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 dl = CSng(txtDislivello.Text)
                 Call ControlloDati()
@@ -135,30 +139,33 @@ Friend Class frmCircolare
             ' The limits are applied in order: at least 5, at most 10 in the demo version, then at
             ' most 300. The demo branch exits early so the 300 check is not reached after its
             ' message.
-            If CShort(txtNsezioni.Text) < 5 Then
+            If CSng(txtNsezioni.Text) < 5 Then
                 MsgBox("Attenzione, il numero minimo di sezioni di calcolo è pari a 5.", CInt(MsgBoxStyle.Critical), "PEFS")
                 With txtNsezioni
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 If VersioneDemo Then
-                    If CShort(txtNsezioni.Text) > 10 Then
+                    If CSng(txtNsezioni.Text) > 10 Then
                         MsgBox("Attenzione, in versione demo il numero massimo di sezioni di calcolo è pari a 10.", CInt(MsgBoxStyle.Critical), "PEFS")
                         With txtNsezioni
                             .SelectAll()
                             .Focus()
                         End With
+                        cmdOK.Enabled = False
                         Exit Sub
                     End If
                 End If
 
-                If CShort(txtNsezioni.Text) > 300 Then
+                If CSng(txtNsezioni.Text) > 300 Then
                     MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", CInt(MsgBoxStyle.Critical), "PEFS")
                     With txtNsezioni
                         .SelectAll()
                         .Focus()
                     End With
+                    cmdOK.Enabled = False
                 Else
                     n = CShort(txtNsezioni.Text)
                     Call ControlloDati()
@@ -183,6 +190,7 @@ Friend Class frmCircolare
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 l1 = CSng(txtTestaPendio.Text)
                 Call ControlloDati()
@@ -208,6 +216,7 @@ Friend Class frmCircolare
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 l2 = CSng(txtBasePendio.Text)
                 Call ControlloDati()
@@ -235,6 +244,7 @@ Friend Class frmCircolare
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 MX = CSng(txtBoxDX.Text)
                 Call ControlloDati()
@@ -260,6 +270,7 @@ Friend Class frmCircolare
                     .SelectAll()
                     .Focus()
                 End With
+                cmdOK.Enabled = False
             Else
                 MZ = CSng(txtBoxDZ.Text)
                 Call ControlloDati()
@@ -445,17 +456,19 @@ Friend Class frmCircolare
                 .SelectAll()
                 .Focus()
             End With
+            cmdOK.Enabled = False
             Exit Sub
         End If
 
         ' The MZ field's own check allows up to 100000, so values between 1500 and 100000 pass
-        ' that field but are stopped here.
+        ' that field but are stopped here, with OK disabled.
         If MZ > 1500 Then
             MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Z non può essere maggiore di 1500 cm (15m)", CInt(MsgBoxStyle.Critical), "PEFS")
             With txtBoxDZ
                 .SelectAll()
                 .Focus()
             End With
+            cmdOK.Enabled = False
             Exit Sub
         End If
 

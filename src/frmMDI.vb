@@ -54,9 +54,8 @@ Friend Class frmMDI
     End Sub
 
     Private Sub ApriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApriToolStripMenuItem.Click
-        ' Any failure while reading, such as a short row or a missing line, jumps to errore;
-        ' values assigned before the failing row keep their new contents and the title already
-        ' shows the new file name.
+        ' Any failure while reading, such as a short row or a missing line, jumps to errore,
+        ' which clears the values already read and the file name.
         On Error GoTo errore
 
 
@@ -227,6 +226,11 @@ Friend Class frmMDI
         Exit Sub
 errore:
         MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", MsgBoxStyle.Critical, "PEFS")
+        ' A file read only in part leaves no project behind, as File > Chiudi.
+        Nuova = True
+        CancellaDati()
+        NomeFileInput = ""
+        Me.Text = "PEFS"
 
 
     End Sub
@@ -257,6 +261,9 @@ errore:
         SaveFileDialog.InitialDirectory = My.Application.Info.DirectoryPath & "\progetti"
         If (SaveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             NomeFileInput = SaveFileDialog.FileName
+        Else
+            ' Cancel writes nothing, not even over the project's own file.
+            Exit Sub
         End If
         If NomeFileInput = "" Then Exit Sub
         Me.Text = "PEFS - " & NomeFileInput
@@ -266,21 +273,21 @@ errore:
         Using fw As New System.IO.StreamWriter(NomeFileInput, False, System.Text.Encoding.UTF8)
 
             ' Text values are wrapped in double quotes so that commas inside them don't split the
-            ' field when the file is parsed.
-            fw.WriteLine("""Comune/Ubicazione:"" , """ & datiGenerali(0) & """")
-            fw.WriteLine("""Lavori:"" ,""" & datiGenerali(1) & """")
-            fw.WriteLine("""Committente:"" , """ & datiGenerali(2) & """")
-            fw.WriteLine("""Progettista:"" , """ & datiGenerali(3) & """")
-            fw.WriteLine("""Data:"" , """ & datiGenerali(4) & """")
-            fw.WriteLine("""Data Revisione:"" , """ & datiGenerali(5) & """")
+            ' field when the file is parsed; a quote inside them is doubled, as the parser reads it.
+            fw.WriteLine("""Comune/Ubicazione:"" , """ & Replace(datiGenerali(0), """", """""") & """")
+            fw.WriteLine("""Lavori:"" ,""" & Replace(datiGenerali(1), """", """""") & """")
+            fw.WriteLine("""Committente:"" , """ & Replace(datiGenerali(2), """", """""") & """")
+            fw.WriteLine("""Progettista:"" , """ & Replace(datiGenerali(3), """", """""") & """")
+            fw.WriteLine("""Data:"" , """ & Replace(datiGenerali(4), """", """""") & """")
+            fw.WriteLine("""Data Revisione:"" , """ & Replace(datiGenerali(5), """", """""") & """")
 
 
             '    scrivi descrizione
-            fw.WriteLine("""RIFERIMENTI.:"" , """ & descrizione & """")
+            fw.WriteLine("""RIFERIMENTI.:"" , """ & Replace(descrizione, """", """""") & """")
 
             '   scrivi _zona_sismica che spiega a che categoria appartiene
             fw.WriteLine("""zs(zona sismica):"" , " & zona_sismica)
-            fw.WriteLine("""cs(tipologia suolo):"" , """ & categoria_suolo & """")
+            fw.WriteLine("""cs(tipologia suolo):"" , """ & Replace(categoria_suolo, """", """""") & """")
             ' Str always writes a period as decimal separator, which Val reads back regardless of
             ' the regional settings; this pair keeps files portable between locales.
             fw.WriteLine("""ag(accelerazione suolo A):"" , " & Str(ag))
@@ -346,20 +353,20 @@ Errore:
         ' apri file e scrivi dati progetto
         Using fw As New System.IO.StreamWriter(NomeFileInput, False, System.Text.Encoding.UTF8)
 
-            fw.WriteLine("""Comune/Ubicazione:"" , """ & datiGenerali(0) & """")
-            fw.WriteLine("""Lavori:"" ,""" & datiGenerali(1) & """")
-            fw.WriteLine("""Committente:"" , """ & datiGenerali(2) & """")
-            fw.WriteLine("""Progettista:"" , """ & datiGenerali(3) & """")
-            fw.WriteLine("""Data:"" , """ & datiGenerali(4) & """")
-            fw.WriteLine("""Data Revisione:"" , """ & datiGenerali(5) & """")
+            fw.WriteLine("""Comune/Ubicazione:"" , """ & Replace(datiGenerali(0), """", """""") & """")
+            fw.WriteLine("""Lavori:"" ,""" & Replace(datiGenerali(1), """", """""") & """")
+            fw.WriteLine("""Committente:"" , """ & Replace(datiGenerali(2), """", """""") & """")
+            fw.WriteLine("""Progettista:"" , """ & Replace(datiGenerali(3), """", """""") & """")
+            fw.WriteLine("""Data:"" , """ & Replace(datiGenerali(4), """", """""") & """")
+            fw.WriteLine("""Data Revisione:"" , """ & Replace(datiGenerali(5), """", """""") & """")
 
 
             '    scrivi descrizione
-            fw.WriteLine("""RIFERIMENTI.:"" , """ & descrizione & """")
+            fw.WriteLine("""RIFERIMENTI.:"" , """ & Replace(descrizione, """", """""") & """")
 
             '   scrivi _zona_sismica che spiega a che categoria appartiene
             fw.WriteLine("""zs(zona sismica):"" , " & zona_sismica)
-            fw.WriteLine("""cs(tipologia suolo):"" , """ & categoria_suolo & """")
+            fw.WriteLine("""cs(tipologia suolo):"" , """ & Replace(categoria_suolo, """", """""") & """")
             fw.WriteLine("""ag(accelerazione suolo A):"" , " & Str(ag))
             fw.WriteLine("""Fo(fattore amplificazione max suolo A):"" , " & Str(Fo))
             fw.WriteLine("""Ss(fattore stratigrafico):"" , " & Str(S))

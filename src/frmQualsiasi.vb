@@ -53,7 +53,9 @@ Friend Class frmQualsiasi
 			Next k
 		End If
 		
+        ' The soil-layer form opens only when the re-check leaves OK enabled.
         Call ControlloDati()
+        If Not cmdOK.Enabled Then Exit Sub
 
         frmStratigrafia.Show()
         frmStratigrafia.BringToFront()
@@ -68,25 +70,28 @@ Friend Class frmQualsiasi
 			cmdOK.Enabled = False
 		Else
 			ErrorProvider.SetError(txtNsezioni, "")
-            ' A value out of range is not stored, so n keeps its previous value. The demo limit is
-            ' checked before the general limit of 300.
-            If CShort(txtNsezioni.Text) < 5 Then
+            ' A value out of range is not stored, so n keeps its previous value, and OK is disabled.
+            ' The demo limit is checked before the general limit of 300.
+            If CSng(txtNsezioni.Text) < 5 Then
                 MsgBox("Attenzione, il numero minimo di sezioni di calcolo è pari a 5.", MsgBoxStyle.Critical, "PEFS")
                 txtNsezioni.SelectAll()
                 txtNsezioni.Focus()
+                cmdOK.Enabled = False
             Else
                 If VersioneDemo = True Then
-                    If CShort(txtNsezioni.Text) > 10 Then
+                    If CSng(txtNsezioni.Text) > 10 Then
                         MsgBox("Attenzione, in versione demo il numero massimo di sezioni di calcolo è pari a 10.", MsgBoxStyle.Critical, "PEFS")
                         txtNsezioni.SelectAll()
                         txtNsezioni.Focus()
+                        cmdOK.Enabled = False
                         Exit Sub
                     End If
                 End If
-                If CShort(txtNsezioni.Text) > 300 Then
+                If CSng(txtNsezioni.Text) > 300 Then
                     MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", MsgBoxStyle.Critical, "PEFS")
                     txtNsezioni.SelectAll()
                     txtNsezioni.Focus()
+                    cmdOK.Enabled = False
                 Else
                     n = CShort(txtNsezioni.Text)
                     Call ControlloDati()
@@ -107,6 +112,7 @@ Friend Class frmQualsiasi
                 MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
                 txtBoxDX.SelectAll()
                 txtBoxDX.Focus()
+                cmdOK.Enabled = False
             Else
                 MX = CSng(txtBoxDX.Text)
                 Call ControlloDati()
@@ -127,6 +133,7 @@ Friend Class frmQualsiasi
                 MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Y non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 txtBoxDZ.SelectAll()
                 txtBoxDZ.Focus()
+                cmdOK.Enabled = False
             Else
                 MZ = CSng(txtBoxDZ.Text)
                 Call ControlloDati()
@@ -208,11 +215,13 @@ Friend Class frmQualsiasi
             MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
             txtBoxDX.SelectAll()
             txtBoxDX.Focus()
+            cmdOK.Enabled = False
             Exit Sub
 		ElseIf MZ > 1500 Then 
             MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Z non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
             txtBoxDZ.SelectAll()
             txtBoxDZ.Focus()
+            cmdOK.Enabled = False
             Exit Sub
         Else
             cmdOK.Enabled = True

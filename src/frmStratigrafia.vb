@@ -8,10 +8,11 @@ Friend Class frmStratigrafia
 	Dim OKsalva As Boolean
 	
 ''' <summary>
-''' Activated runs each time the form becomes active again, so the view always returns to layer 1.
+''' Activated runs each time the form becomes active again; the view starts at layer 1 only when the
+''' form opens, and otherwise reloads the layer on screen.
 ''' </summary>
 Private Sub frmStratigrafia_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-		cont = 1   'si comincia dallo strato n.1
+		If cont = 0 Then cont = 1   'si comincia dallo strato n.1
 		lettura()    'al caricamento della form, viene visualizzato lo strato n.1
 	End Sub
 	
@@ -228,15 +229,22 @@ lblStrato.Text = CStr(cont)
             End If
         End If
 
+        ' A value over a field's limit, refused by its Validating handler, is refused here too.
+        If CSng(txtPesoSp.Text) > 1 Or CSng(txtAngoloCar.Text) > 80 Or CSng(txtCoesione.Text) > 10 Then
+            MsgBox("Attenzione, valori oltre i limiti ammessi.", 16, "PEFS")
+            OKsalva = False
+            Exit Sub
+        End If
 
         psp(cont) = CSng(txtPesoSp.Text)
         aa(cont) = CSng(txtAngoloCar.Text)
         coes(cont) = CSng(txtCoesione.Text)
         OKsalva = True
         Exit Sub
-' On a conversion error only the message is shown, and OKsalva keeps whatever value it had before.
+' On a conversion error the message is shown and OKsalva is False, so forward, back and OK stay here.
 ErrHandler:
         MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", 16, "SISMUR")
+        OKsalva = False
 
 	End Sub
 	

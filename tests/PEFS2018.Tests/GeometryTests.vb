@@ -62,4 +62,65 @@ Public Class GeometryTests
         Assert.Equal({"Attenzione, la dimensione del box d'inquadramento lungo l'asse Z non può essere maggiore di 1500 cm (15m)"}, Ui.Messages.Distinct())
         Assert.False(enabled)
     End Sub
+
+    ''' <summary>A refused value leaves OK disabled, and OK re-checks the fields before the layers open.</summary>
+    <Fact>
+    Public Sub ARefusedValueKeepsTheLayersClosed()
+        Flow.NewProject()
+        Flow.MainData(2, 1)
+        For Each answer In Enumerable.Range(1, 6)
+            Ui.Expect(Ui.Press(DialogResult.OK))
+        Next
+        Dim enabled = Ui.Run(Function()
+                                 With Ui.Forms.frmQualsiasi
+                                     Flow.Type(.txtNsezioni, "10")
+                                     Flow.Type(.txtBoxDX, "1000")
+                                     Flow.Type(.txtBoxDZ, "1000")
+                                     Dim states As New List(Of Boolean) From {.cmdOK.Enabled}
+                                     Flow.Type(.txtNsezioni, "400")
+                                     states.Add(.cmdOK.Enabled)
+                                     .cmdOK.PerformClick()
+                                     Flow.Type(.txtNsezioni, "99999")
+                                     Flow.Type(.txtNsezioni, "10")
+                                     Flow.Type(.txtBoxDZ, "1600")
+                                     states.Add(.cmdOK.Enabled)
+                                     ' A height typed but not yet validated is checked by OK itself.
+                                     Flow.Type(.txtBoxDZ, "1000")
+                                     .txtBoxDZ.Text = "1600"
+                                     .cmdOK.PerformClick()
+                                     Return states
+                                 End With
+                             End Function)
+        Assert.Equal({True, False, False}, enabled)
+        Assert.Equal(10S, PEFS2018.n)
+        Assert.False(Ui.Run(Function() Ui.Forms.frmStratigrafia.Visible))
+
+        Flow.NewProject()
+        Flow.MainData(1, 1)
+        For Each answer In Enumerable.Range(1, 6)
+            Ui.Expect(Ui.Press(DialogResult.OK))
+        Next
+        enabled = Ui.Run(Function()
+                             With Ui.Forms.frmCircolare
+                                 For Each pair In {(.txtLunghezza, "600"), (.txtDislivello, "300"), (.txtNsezioni, "7"), (.txtTestaPendio, "200"), (.txtBasePendio, "200"), (.txtBoxDX, "1000"), (.txtBoxDZ, "1000")}
+                                     Flow.Type(pair.Item1, pair.Item2)
+                                 Next
+                                 Dim states As New List(Of Boolean) From {.cmdOK.Enabled}
+                                 Flow.Type(.txtNsezioni, "400")
+                                 states.Add(.cmdOK.Enabled)
+                                 .cmdOK.PerformClick()
+                                 Flow.Type(.txtNsezioni, "99999")
+                                 Flow.Type(.txtNsezioni, "7")
+                                 Flow.Type(.txtBoxDZ, "1600")
+                                 states.Add(.cmdOK.Enabled)
+                                 Flow.Type(.txtBoxDZ, "1000")
+                                 .txtBoxDZ.Text = "1600"
+                                 .cmdOK.PerformClick()
+                                 Return states
+                             End With
+                         End Function)
+        Assert.Equal({True, False, False}, enabled)
+        Assert.Equal(7S, PEFS2018.n)
+        Assert.False(Ui.Run(Function() Ui.Forms.frmStratigrafia.Visible))
+    End Sub
 End Class

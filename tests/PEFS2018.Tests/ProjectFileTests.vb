@@ -6,7 +6,7 @@ Public Class ProjectFileTests
     Public Sub SaveThenOpenGivesBackTheSameValues()
         Ui.Clear()
         Ui.Run(Sub()
-                   PEFS2018.datiGenerali(0) = "Torino, via Roma"
+                   PEFS2018.datiGenerali(0) = "Torino, via ""Roma"""
                    PEFS2018.descrizione = "prova"
                    PEFS2018.zona_sismica = 3
                    PEFS2018.categoria_suolo = "B"
@@ -32,7 +32,7 @@ Public Class ProjectFileTests
         Ui.Expect(Ui.ChooseFile(pef))
         Ui.Run(Sub() Ui.Forms.frmMDI.ApriToolStripMenuItem.PerformClick())
 
-        Assert.Equal("Torino, via Roma", PEFS2018.datiGenerali(0))
+        Assert.Equal("Torino, via ""Roma""", PEFS2018.datiGenerali(0))
         Assert.Equal("B", PEFS2018.categoria_suolo)
         Assert.Equal(0.25F, PEFS2018.ag)
         Assert.Equal(2S, PEFS2018.metodo)
@@ -49,6 +49,14 @@ Public Class ProjectFileTests
         Ui.Run(Sub()
                    PEFS2018.ag = 0.3
                    Ui.Forms.frmMDI.SalvaToolStripMenuItem.PerformClick()
+               End Sub)
+        Assert.Matches("""ag\(accelerazione suolo A\):"" , +0?\.3\r?\n", File.ReadAllText(pef))
+
+        ' Salva con nome, cancelled, leaves the file as it was.
+        Ui.Expect(Ui.Press(DialogResult.Cancel))
+        Ui.Run(Sub()
+                   PEFS2018.ag = 0.4
+                   Ui.Forms.frmMDI.SalvaConNomeToolStripMenuItem.PerformClick()
                End Sub)
         Assert.Matches("""ag\(accelerazione suolo A\):"" , +0?\.3\r?\n", File.ReadAllText(pef))
     End Sub

@@ -37,4 +37,24 @@ Public Class StratigrafiaTests
         Assert.Equal("1", layer)
         Assert.Equal(0.0F, PEFS2018.psp(1))
     End Sub
+
+    <Fact>
+    Public Sub AValueOverItsLimitIsNotSaved()
+        Flow.NewProject()
+        Flow.MainData(2, 1)
+        Flow.AnySurface(5, 1000, 1000)
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Dim layer = Ui.Run(Function()
+                               With Ui.Forms.frmStratigrafia
+                                   Flow.Type(.txtPesoSp, "2")
+                                   .txtAngoloCar.Text = "30"
+                                   .avanti.PerformClick()
+                                   Return .lblStrato.Text
+                               End With
+                           End Function)
+        Assert.Equal({"Attenzione, Peso specifico troppo elevato", "Attenzione, valori oltre i limiti ammessi."}, Ui.Messages)
+        Assert.Equal("1", layer)
+        Assert.Equal(0.0F, PEFS2018.psp(1))
+    End Sub
 End Class
