@@ -5,6 +5,12 @@ Partial Friend Class frmRisultatiCircolare
 	
 	Private Sub frmRisultatiCircolare_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
+		' Runs on the first activation, when the form opens; coming back to the form later keeps
+		' its results and the chosen vertex.
+		Static aperta As Boolean
+		If aperta Then Exit Sub
+		aperta = True
+
 		ModuloMain.FaseCalcoloOK = False
 		cmdVisualizzaRisultati.Enabled = False 
 		cmdSalva.Enabled = False
@@ -31,7 +37,7 @@ Partial Friend Class frmRisultatiCircolare
 		
 		RicercaRaggio()
 		
-		' The view restarts at the first vertex every time the form is activated.
+		' The view starts at the first vertex.
 		cont = 1
 		lettura()
 		
@@ -91,6 +97,8 @@ Partial Friend Class frmRisultatiCircolare
 		For i = 1 To 6
 			If optStrato(i).Checked = True Then ModificaDisegno = True
 		Next 
+		' The fields typed for the current vertex are saved before another is picked.
+		salva()
 		XB = ModuloMain.MX
 		For i = 1 To l
 			' Picks the vertex nearest the floored click x. A vertex farther than MX is never
@@ -338,8 +346,8 @@ Partial Friend Class frmRisultatiCircolare
 			br.DrawString("Griglia 200x200 / Valori: ag=" & CStr(ModuloMain.ag) & "g - Kh=" & CStr(ModuloMain.Kh) & "g ", fontGrigliaInterna, myBrushNeroTesto, ModuloMain.MX - measure.Width, ModuloMain.MZ - measure.Height)
 		End If
 
-		' A 100-unit grid is drawn when either box side is under 5000.
-		If ModuloMain.MX < 5000 Or ModuloMain.MZ < 5000 Then
+		' A 100-unit grid is drawn when both box sides are under 5000.
+		If ModuloMain.MX < 5000 And ModuloMain.MZ < 5000 Then
 			For da = 100 To ModuloMain.MZ - 100 Step 100
 				br.DrawLine(myPenGrigliaInterna, 0, da, ModuloMain.MX, da)
 			Next 
@@ -421,6 +429,13 @@ Partial Friend Class frmRisultatiCircolare
 		myPenAlfa.Dispose()
 		myPenPt.Dispose()
 		myPenPc.Dispose()
+		myPenGrigliaInterna.Dispose()
+		myPenNero.Dispose()
+		fontTesto.Dispose()
+		fontGrigliaInterna.Dispose()
+		fontIndici.Dispose()
+		myBrushNeroTesto.Dispose()
+		myBrushTestoFalda.Dispose()
 
 		Exit Sub
 

@@ -100,8 +100,9 @@ Err_cmdCalcolaCoefficiente_Click:
         If txtRaggio.Text = "" Then
             Beep()
         Else
-            ' The 100000 cm cap matches the limit used by RicercaRaggio.
-            If CSng(txtRaggio.Text) > 100000 Then
+            ' The 100000 cm cap matches the limit used by RicercaRaggio. Pasted text that is not a
+            ' number is left for CALCOLA, which refuses it.
+            If IsNumeric(txtRaggio.Text) AndAlso CSng(txtRaggio.Text) > 100000 Then
                 MsgBox("Attenzione, il raggio non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 txtRaggio.Text = ""
             End If
@@ -268,11 +269,11 @@ Err_cmdCalcolaCoefficiente_Click:
 
         Dim valore As Single
 
-        ' valore is the water height above the slope at this section. A value of exactly 0 still
-        ' shows the immersed-slope notice.
+        ' valore is the water height above the slope at this section. The immersed-slope notice
+        ' shows only when it is above 0.
         valore = za(cont) - zu(cont)
 
-        If valore < 0 Then
+        If valore <= 0 Then
             valore = 0
             lblAvviso2.Text = ""
         Else

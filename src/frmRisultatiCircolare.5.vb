@@ -165,8 +165,6 @@ Partial Friend Class frmRisultatiCircolare
                     sw.WriteLine("")
                     sw.WriteLine("Le equazioni d'equilibrio utilizzate si riferiscono alle forze verticali")
                     sw.WriteLine("per il calcolo di N, ed alle forze orizzontali.")
-                    sw.WriteLine("- che prudenzialmente per vibrazioni sismiche sia nulla la variazione delle")
-                    sw.WriteLine("  forze verticali d'interconcio.")
 
                 Else
 

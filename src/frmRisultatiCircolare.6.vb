@@ -57,15 +57,16 @@ Partial Friend Class frmRisultatiCircolare
             For m = 1 To 6
                 If psp(m) = 0 Then GoTo 310
                 ' Counts whole units j from 0 to prof, and adds psp(m) once for each j inside
-                ' both the slice span and layer m. For example, a span of 2..5 inside layer
-                ' 0..10 adds 4 × psp(m). A negative prof runs no steps, and prof above 32767
-                ' makes CShort overflow.
+                ' both the slice span and layer m, each taken from its start up to, not
+                ' including, its end, so a unit on a boundary counts once. For example, a span
+                ' of 2..5 inside layer 0..10 adds 3 × psp(m). A negative prof runs no steps, and
+                ' prof above 32767 makes CShort overflow.
                 For j = 0 To CShort(prof)
                     Dim h As Single = 1 * j
-                    If h >= Ystbaricentro And h <= Yhbaricentro Then
+                    If h >= Ystbaricentro And h < Yhbaricentro Then
                         ' p(0) is never assigned and stays 0, so layer 1 spans from 0 up to
                         ' p(1).
-                        If h >= p(m - 1) And h <= p(m) Then
+                        If h >= p(m - 1) And h < p(m) Then
                             pc = pc + psp(m) * 1
                         End If
                     End If

@@ -4,6 +4,12 @@ Partial Friend Class frmRisultatiQualsiasi
     Inherits System.Windows.Forms.Form
     Private Sub frmRisultatiQualsiasi_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
 
+        ' Runs on the first activation, when the form opens; coming back to the form later keeps
+        ' its results and the chosen section.
+        Static aperta As Boolean
+        If aperta Then Exit Sub
+        aperta = True
+
         ' Results and save stay disabled until a new calculation succeeds.
         FaseCalcoloOK = False
 
@@ -68,6 +74,8 @@ Partial Friend Class frmRisultatiQualsiasi
             If optStrato(i).Checked = True Then ModificaDisegno = True
         Next i
 
+        ' The fields typed for the current section are saved before another is picked.
+        salva()
         xg = MX
         ' Picks the section nearest the cursor. Strict < keeps the lower index on ties. Starting
         ' at MX assumes no distance inside the box exceeds it.
@@ -237,8 +245,8 @@ Partial Friend Class frmRisultatiQualsiasi
 
         gr.DrawRectangle(Pens.Black, 0, 0, MX, MZ)
 
-        ' The 200 grid applies when either side is at least 5000 and the 100 grid when either side
-        ' is below 5000. When one side is large and the other small, both blocks run.
+        ' The 200 grid applies when either side is at least 5000 and the 100 grid when both sides
+        ' are below 5000.
         If MX >= 5000 Or MZ >= 5000 Then
             i = 200
             While i <= (MZ - 200)
@@ -258,7 +266,7 @@ Partial Friend Class frmRisultatiQualsiasi
             gr.DrawString("Griglia 200x200 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", q, w, MX - dimensioniTesto.Width, MZ - dimensioniTesto.Height)
         End If
 
-        If MX < 5000 Or MZ < 5000 Then
+        If MX < 5000 And MZ < 5000 Then
             i = 100
             While i <= (MZ - 100)
                 gr.DrawLine(PenMin, 0, i, MX, i)
@@ -324,6 +332,7 @@ Partial Friend Class frmRisultatiQualsiasi
         End If
 
         GrayPen.Dispose() : PenMed.Dispose() : PenF.Dispose() : PenZ.Dispose() : PenZ2.Dispose()
+        PenMin.Dispose() : PenN.Dispose() : m.Dispose() : q.Dispose() : fontConci.Dispose() : w.Dispose() : c.Dispose()
 
         Exit Sub
 Msg:

@@ -326,18 +326,18 @@ err_salva:
                 zs(4) = (zs4(i + 1) + zs4(i)) / 2
                 zs(5) = (zs5(i + 1) + zs5(i)) / 2
                 zs(6) = (zs6(i + 1) + zs6(i)) / 2
-                ' Fm adds psp(ips) once for every whole level j from y to z inclusive that lies in
-                ' layer ips. A level on a shared boundary counts for both layers. Example: one
-                ' layer with psp = 2 covering y = 10 to z = 20 gives 11 levels, Fm = 22, and with
-                ' m = 10, g = 2.2.
+                ' Fm adds psp(ips) once for every whole level j from y up to, not including, z
+                ' that lies in layer ips, from its top boundary up to, not including, its bottom
+                ' one, so each level counts once. Example: one layer with psp = 2 covering y = 10
+                ' to z = 20 gives 10 levels, Fm = 20, and with m = 10, g = 2.
                 For ips = 1 To 6
                     ' Layers with psp = 0 add nothing and are skipped.
                     If psp(ips) = 0 Then
                     Else
                         For j = 0 To v1
                             punto = 1 * j
-                            If punto >= y And punto <= z Then   'se il punto ricade nella sezione del concio
-                                If punto >= zs(ips - 1) And punto <= zs(ips) Then   'se il punto ricade nella sezione del layer analizzato
+                            If punto >= y And punto < z Then   'se il punto ricade nella sezione del concio
+                                If punto >= zs(ips - 1) And punto < zs(ips) Then   'se il punto ricade nella sezione del layer analizzato
                                     Fm = Fm + psp(ips) * 1
                                 End If
                             End If

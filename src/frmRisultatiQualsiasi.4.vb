@@ -366,8 +366,6 @@ Partial Class frmRisultatiQualsiasi
                     utfFile.WriteLine("")
                     utfFile.WriteLine("Le equazioni d'equilibrio utilizzate si riferiscono alle forze verticali")
                     utfFile.WriteLine("per il calcolo di N, ed alle forze orizzontali.")
-                    utfFile.WriteLine("- che prudenzialmente per vibrazioni sismiche sia nulla la variazione delle")
-                    utfFile.WriteLine("  forze verticali d'interconcio.")
                 Else
                     utfFile.WriteLine("- che sia nulla la variazione delle forze verticali d'interconcio, o almeno sia nullo")
                     utfFile.WriteLine("  il valore della funzione <If> di seguito indicata.")

@@ -132,7 +132,9 @@ err_cmdImpostaStampante_Click:
             End If
 
         Catch ex As Exception
-            ' An exception stops the remaining sections; jobs already sent stay printed.
+            ' An exception stops the remaining sections; jobs already sent stay printed, and the
+            ' section file being read is closed.
+            If LetturaFile IsNot Nothing Then LetturaFile.Close()
             MessageBox.Show(ex.Message)
 
         End Try
@@ -181,6 +183,8 @@ err_cmdImpostaStampante_Click:
         If (LetturaFile.EndOfStream()) Then
             LetturaFile.Close()
         End If
+        fnt.Dispose()
+        fnt2.Dispose()
 
     End Sub
 
@@ -220,7 +224,7 @@ err_cmdImpostaStampante_Click:
         e.Graphics.DrawString("Pagina " & Pagina, fnt2, Brushes.Black, rightMargin - 70, bottomMargin - fHtF2)
 
         'determine how many lines to print per page
-        Static linesPerPage As Int16 = CShort((pageHeight - 10 - fHtF1 - fHtF2) / fHtF3 - 2)
+        Dim linesPerPage As Int16 = CShort((pageHeight - 10 - fHtF1 - fHtF2) / fHtF3 - 2)
         'print each line of the file
         Do
             line = LetturaFile.ReadLine
@@ -242,6 +246,9 @@ err_cmdImpostaStampante_Click:
         If (LetturaFile.EndOfStream()) Then
             LetturaFile.Close()
         End If
+        fnt.Dispose()
+        fnt2.Dispose()
+        fnt3.Dispose()
 
     End Sub
 
@@ -443,6 +450,10 @@ err_cmdImpostaStampante_Click:
         mgr.Dispose()
         mr.Dispose()
         mg.Dispose()
+        mb.Dispose()
+        mg2.Dispose()
+        fnt.Dispose()
+        fntX.Dispose()
 
     End Sub
 

@@ -9,13 +9,16 @@ Friend Class frmVisualizza
 	
 	
 	''' <summary>
-	''' Activated fires each time the form regains focus, and Shown each time it opens (Mono raises
-	''' no Activated without a window manager), so the general page and caption are reloaded then,
-	''' replacing any section on screen.
+	''' Shown fires each time the form opens, so it opens on the general page and caption; coming
+	''' back to the form keeps the section on screen. A failed load shows its message.
 	''' </summary>
-	Private Sub frmVisualizza_Activated(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Activated, MyBase.Shown
+	Private Sub frmVisualizza_Shown(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Shown
+		On Error GoTo errore
 		RichTextBox.LoadFile(My.Application.Info.DirectoryPath & "\primapagina.rtf", RichTextBoxStreamType.PlainText)
 		Me.Text = "   Dati generali e indice delle varie sezioni."
+		Exit Sub
+errore:
+		MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", MsgBoxStyle.Critical, "PEFS")
 	End Sub
 
 	Private Sub cmdSezione_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSezione.Click

@@ -78,7 +78,7 @@ Public Class ProjectFileTests
         Ui.Expect(Ui.Press(DialogResult.OK))
         Ui.Run(Sub() Ui.Forms.frmStratigrafia.cmdOK.PerformClick())
         Flow.Calculate()
-        Assert.Equal("4,977", Flow.SafetyFactor())
+        Assert.Equal("5,024", Flow.SafetyFactor())
         Assert.Contains("FILE: esempio.pef", Flow.Page("primapagina"))
     End Sub
 End Class

@@ -82,6 +82,34 @@ Public Class RisultatiCircolareTests
                End Sub)
         Assert.StartsWith("Attenzione, il raggio scelto è minore del raggio minimo rm=", Assert.Single(Ui.Messages))
         Assert.False(File.Exists(Path.Combine(Flow.Folder, "sezione03.rtf")))
+
+        ' Pasted text that is not a number is refused by CALCOLA's message.
+        Ui.Clear()
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiCircolare
+                       .txtRaggio.Text = "abc"
+                       .cmdCalcolaCoefficiente.PerformClick()
+                   End With
+               End Sub)
+        Assert.StartsWith("Errore N.", Assert.Single(Ui.Messages))
+        Assert.False(File.Exists(Path.Combine(Flow.Folder, "sezione03.rtf")))
+    End Sub
+
+    <Fact>
+    Public Sub ComingBackToTheFormKeepsItsResults()
+        CircularSlope()
+        Dim found = Shown()
+        Dim typed = CalculateAt(CStr(CInt(found(0)) + 100))
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiCircolare
+                       .avanti.PerformClick()
+                       Ui.Forms.frmStratigrafia.Activate()
+                       .Activate()
+                       Assert.Equal("2", .lblSezione.Text)
+                   End With
+               End Sub)
+        Assert.Equal({CStr(CInt(found(0)) + 100), typed}, Shown())
     End Sub
 
     <Fact>
@@ -116,6 +144,13 @@ Public Class RisultatiCircolareTests
             Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdVisualizzaRisultati.PerformClick())
             Assert.Equal("Dati generali e indice delle varie sezioni." & vbLf & general, shown)
         Next
+
+        ' With the general page gone, the viewer shows the error and closes.
+        File.Delete(Path.Combine(Flow.Folder, "primapagina.rtf"))
+        Ui.Expect(Ui.Press(DialogResult.Cancel))
+        Ui.Expect(Ui.Press(DialogResult.OK))
+        Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdVisualizzaRisultati.PerformClick())
+        Assert.StartsWith("Errore N.", Assert.Single(Ui.Messages))
     End Sub
 
     <Fact>

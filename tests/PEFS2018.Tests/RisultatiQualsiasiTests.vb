@@ -19,6 +19,22 @@ Public Class RisultatiQualsiasiTests
     End Sub
 
     <Fact>
+    Public Sub ComingBackToTheFormKeepsItsResults()
+        Flow.InfiniteSlope(1)
+        Ui.Run(Sub()
+                   With Ui.Forms.frmRisultatiQualsiasi
+                       .avanti.PerformClick()
+                       .cmdCalcola.PerformClick()
+                       Ui.Forms.frmStratigrafia.Activate()
+                       .Activate()
+                       Assert.Equal("2", .lblSezione.Text)
+                       Assert.True(.cmdVisualizzaRisultati.Enabled)
+                   End With
+               End Sub)
+        Assert.True(PEFS2018.FaseCalcoloOK)
+    End Sub
+
+    <Fact>
     Public Sub BishopConvergesToTheInfiniteSlopeFactor()
         ' With no cohesion, water or earthquake every slice gives F = tan ø / tan ß = 0,57735 / 0,5,
         ' which the iteration reaches from its start at 1.
@@ -63,10 +79,10 @@ Public Class RisultatiQualsiasiTests
                End Sub)
         Flow.Calculate()
         Dim rows = Flow.Page("sezione05").Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(r) r.StartsWith("  1 ") OrElse r.StartsWith("  2 ")).ToArray()
-        ' Slice 1: W = (h * Y + q) dx = (100 * 0,00202 + 0,5) * 100, no water.
-        Assert.Matches("^\s+1\s+70,20\s+0,00\s+0,00\s", rows(0))
-        ' Slice 2: W = 100 * 0,00202 * 100; U = 0,001 * u * L = 0,001 * 50 * 111.
-        Assert.Matches("^\s+2\s+20,20\s+0,00\s+5,55\s", rows(1))
+        ' Slice 1: W = (h * Y + q) dx = (100 * 0,002 + 0,5) * 100, no water.
+        Assert.Matches("^\s+1\s+70,00\s+0,00\s+0,00\s", rows(0))
+        ' Slice 2: W = 100 * 0,002 * 100; U = 0,001 * u * L = 0,001 * 50 * 111.
+        Assert.Matches("^\s+2\s+20,00\s+0,00\s+5,55\s", rows(1))
     End Sub
 
     <Fact>
@@ -105,6 +121,8 @@ Public Class RisultatiQualsiasiTests
                                        Dim args As New MouseEventArgs(MouseButtons.Left, 1, CInt((x + 20) / scale), CInt((z + 20) / scale), 0)
                                        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.Grafico, {args})
                                    End Sub
+                       ' The water typed for section 1 is kept when section 3 is picked in the drawing.
+                       .txtZu.Text = "120"
                        mouse("OnMouseDown", 205, 100)
                        mouse("OnMouseMove", 205, 60)
                        mouse("OnMouseUp", 205, 60)
@@ -113,5 +131,6 @@ Public Class RisultatiQualsiasiTests
                End Sub)
         Assert.InRange(PEFS2018.za(3), 57.0F, 63.0F)
         Assert.Equal(150.0F, PEFS2018.za(4))
+        Assert.Equal(120.0F, PEFS2018.zu(1))
     End Sub
 End Class
