@@ -84,7 +84,7 @@ Friend Class frmCircolare
             ' disabled; e.Cancel is not set, so the field is reselected and refocused to bring the
             ' user back.
             If CSng(txtLunghezza.Text) > 100000 Then
-                MsgBox("Attenzione, la lunghezza orizzontale del pendio non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, la lunghezza orizzontale del pendio non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 With txtLunghezza
                     .SelectAll()
                     .Focus()
@@ -111,7 +111,7 @@ Friend Class frmCircolare
         Else
             ErrorProvider.SetError(txtDislivello, "")
             If CSng(txtDislivello.Text) > 100000 Then
-                MsgBox("Attenzione, il dislivello del pendio non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, il dislivello del pendio non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 With txtDislivello
                     .SelectAll()
                     .Focus()
@@ -140,7 +140,7 @@ Friend Class frmCircolare
             ' most 300. The demo branch exits early so the 300 check is not reached after its
             ' message.
             If CSng(txtNsezioni.Text) < 5 Then
-                MsgBox("Attenzione, il numero minimo di sezioni di calcolo è pari a 5.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, il numero minimo di sezioni di calcolo è pari a 5.", MsgBoxStyle.Critical, "PEFS")
                 With txtNsezioni
                     .SelectAll()
                     .Focus()
@@ -149,7 +149,7 @@ Friend Class frmCircolare
             Else
                 If VersioneDemo Then
                     If CSng(txtNsezioni.Text) > 10 Then
-                        MsgBox("Attenzione, in versione demo il numero massimo di sezioni di calcolo è pari a 10.", CInt(MsgBoxStyle.Critical), "PEFS")
+                        MsgBox("Attenzione, in versione demo il numero massimo di sezioni di calcolo è pari a 10.", MsgBoxStyle.Critical, "PEFS")
                         With txtNsezioni
                             .SelectAll()
                             .Focus()
@@ -160,7 +160,7 @@ Friend Class frmCircolare
                 End If
 
                 If CSng(txtNsezioni.Text) > 300 Then
-                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", CInt(MsgBoxStyle.Critical), "PEFS")
+                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", MsgBoxStyle.Critical, "PEFS")
                     With txtNsezioni
                         .SelectAll()
                         .Focus()
@@ -185,7 +185,7 @@ Friend Class frmCircolare
         Else
             ErrorProvider.SetError(txtTestaPendio, "")
             If CSng(txtTestaPendio.Text) > (100000) Then
-                MsgBox("Attenzione, la posizione del punto (O) da testa pendio non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, la posizione del punto (O) da testa pendio non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 With txtTestaPendio
                     .SelectAll()
                     .Focus()
@@ -211,7 +211,7 @@ Friend Class frmCircolare
         Else
             ErrorProvider.SetError(txtBasePendio, "")
             If CSng(txtBasePendio.Text) > (100000) Then
-                MsgBox("Attenzione, la posizione del punto (P) da base pendio non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, la posizione del punto (P) da base pendio non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 With txtBasePendio
                     .SelectAll()
                     .Focus()
@@ -239,7 +239,7 @@ Friend Class frmCircolare
             ErrorProvider.SetError(txtBoxDX, "")
             ' The X box is capped at 1500 here, the same limit ControlloDati applies.
             If CSng(txtBoxDX.Text) > (1500) Then
-                MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
                 With txtBoxDX
                     .SelectAll()
                     .Focus()
@@ -265,7 +265,7 @@ Friend Class frmCircolare
         Else
             ErrorProvider.SetError(txtBoxDZ, "")
             If CSng(txtBoxDZ.Text) > (100000) Then
-                MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Y non può essere maggiore di 100000cm.", CInt(MsgBoxStyle.Critical), "PEFS")
+                MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Y non può essere maggiore di 100000cm.", MsgBoxStyle.Critical, "PEFS")
                 With txtBoxDZ
                     .SelectAll()
                     .Focus()
@@ -451,7 +451,7 @@ Friend Class frmCircolare
         End If
 
         If MX > 1500 Then
-            MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", CInt(MsgBoxStyle.Critical), "PEFS")
+            MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse X non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
             With txtBoxDX
                 .SelectAll()
                 .Focus()
@@ -463,7 +463,7 @@ Friend Class frmCircolare
         ' The MZ field's own check allows up to 100000, so values between 1500 and 100000 pass
         ' that field but are stopped here, with OK disabled.
         If MZ > 1500 Then
-            MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Z non può essere maggiore di 1500 cm (15m)", CInt(MsgBoxStyle.Critical), "PEFS")
+            MsgBox("Attenzione, la dimensione del box d'inquadramento lungo l'asse Z non può essere maggiore di 1500 cm (15m)", MsgBoxStyle.Critical, "PEFS")
             With txtBoxDZ
                 .SelectAll()
                 .Focus()
@@ -479,7 +479,7 @@ Friend Class frmCircolare
 ' Any runtime error in the checks ends up here and is reported with its number and description; OK
 ' is not enabled on this path.
 lbErrori:
-        MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", CShort(MsgBoxStyle.Critical), "PEFS")
+        MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", MsgBoxStyle.Critical, "PEFS")
     End Sub
 
 End Class

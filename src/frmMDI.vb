@@ -91,7 +91,7 @@ Friend Class frmMDI
                     ' Header rows hold a label in field 0 and the value in field 1, so only field
                     ' 1 is kept and the label text may differ freely between the two save
                     ' routines.
-                    datiGenerali(i) = CStr(currentRow(1))
+                    datiGenerali(i) = currentRow(1)
 
                 Next
 
@@ -99,7 +99,7 @@ Friend Class frmMDI
                 ' leggo Descrizione
 
                 currentRow = MyReader.ReadFields
-                descrizione = CStr(currentRow(1))
+                descrizione = currentRow(1)
 
                 ' leggo Zona sismica zona_sismica e assegno per calcolo azione sismica
                 currentRow = MyReader.ReadFields
@@ -107,7 +107,7 @@ Friend Class frmMDI
                 ' row loads as zero rather than raising an error.
                 zona_sismica = Val(currentRow(1))
                 currentRow = MyReader.ReadFields
-                categoria_suolo = CStr(currentRow(1))
+                categoria_suolo = currentRow(1)
 
                 currentRow = MyReader.ReadFields
                 ag = Val(currentRow(1))
@@ -135,7 +135,7 @@ Friend Class frmMDI
 
                 ' leggo Numero Sezioni n
                 currentRow = MyReader.ReadFields
-                commento = CStr(currentRow(0))
+                commento = currentRow(0)
                 currentRow = MyReader.ReadFields
                 ' From here the count rows carry their value in field 0, because the save writes
                 ' n, MX and MZ alone on their lines.
@@ -149,7 +149,7 @@ Friend Class frmMDI
 
                 ' leggo Geometria
                 currentRow = MyReader.ReadFields
-                commento = CStr(currentRow(0))
+                commento = currentRow(0)
 
                 ' Row order decides the index j; the number in the first column is read into ii
                 ' and does not choose the slot.
@@ -165,7 +165,7 @@ Friend Class frmMDI
 
                 ' leggo tabella terreni
                 currentRow = MyReader.ReadFields
-                commento = CStr(currentRow(0))
+                commento = currentRow(0)
 
                 ' The soil table always has exactly 6 rows, whatever the number of sections.
                 For j = 1 To 6
@@ -177,7 +177,7 @@ Friend Class frmMDI
                 Next
 
                 currentRow = MyReader.ReadFields
-                commento = CStr(currentRow(0))
+                commento = currentRow(0)
                 For j = 1 To n
                     currentRow = MyReader.ReadFields
                     ii = Val(currentRow(0))
@@ -191,7 +191,7 @@ Friend Class frmMDI
 
 
                 currentRow = MyReader.ReadFields
-                commento = CStr(currentRow(0))
+                commento = currentRow(0)
                 ' Loads are stored per slice between consecutive sections, so there are n - 1 of
                 ' them; with n = 0 or 1 no load row is read.
                 For j = 1 To n - 1

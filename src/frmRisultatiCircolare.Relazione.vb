@@ -359,7 +359,7 @@ Partial Friend Class frmRisultatiCircolare
                     ' 0.01745 approximates pi/180, so this turns the base angle from radians into
                     ' degrees and adds 0.001 degree; for example, teta = 0.5236 gives 30.0057 +
                     ' 0.001, printed as 30.01.
-                    angolo = CSng(0.001 + teta(i) / 0.01745)
+                    angolo = 0.001 + teta(i) / 0.01745
                     ' The slice number is printed twice, once as the slice and once as its left
                     ' section i, with i + 1 as its right section j; for example, slice 3 prints as
                     ' "3 3 4".

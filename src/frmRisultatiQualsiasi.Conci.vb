@@ -47,7 +47,7 @@ Partial Friend Class frmRisultatiQualsiasi
                     sviluppoL = sviluppoL + l(i)
                     ' 0.01745 is about π/180, so radians become degrees. For example, teta =
                     ' 0.5236 gives about 30.006 and prints as 30.01.
-                    ang = CSng(0.001 + teta(i) / 0.01745)
+                    ang = 0.001 + teta(i) / 0.01745
                     r = String.Format("{0,3:##0}{1,5:##0}{2,6:##0}{3,6:###0}{4,6:###0}{5,6:###0}{6,6:###0}{7,6:###0}{8,7:##0.00}{9,7:##0.00}{10,8:##0.00}{11,9:###0.00}", i, i, i + 1,
                                      dx(i), l(i), hm(i), hw(i), u(i), fcal(i), ang, ccal(i), qq(i))
                     outStr.WriteLine(r)
@@ -252,7 +252,7 @@ gestioneerrore:
         For i = 1 To n - 1
             ' This is the base slope between consecutive sections. Equal X values give ±Infinity
             ' in Single, and Atan then returns ±π/2.
-            teta(i) = CSng(Math.Atan((zb(i + 1) - zb(i)) / (X(i + 1) - X(i))))
+            teta(i) = Math.Atan((zb(i + 1) - zb(i)) / (X(i + 1) - X(i)))
         Next
 
         ' Calcolo altezza falda, altezza media e forze acqua, per ogni concio
@@ -263,7 +263,7 @@ gestioneerrore:
             ' za. For example, za 100 and 110 with zb 300 and 320 give 205.
             hm(i) = ((zb(i + 1) + zb(i) - za(i + 1)) - za(i)) / 2.0
             ' Math.Round rounds halves to even, so 204.5 becomes 204.
-            hm(i) = CSng(Math.Round(CDbl(hm(i))))
+            hm(i) = Math.Round(hm(i))
             h1 = hm(i)
             ' Int floors the mean: (101 + 104) / 2 = 102.5 gives 102.
             za1 = Int((za(i + 1) + za(i)) / 2.0F) ' Quota media piano campagna
@@ -319,7 +319,7 @@ a317:
             Else
                 'Trovo quota media in asse
                 g(i) = zq / h1
-                g(i) = CSng(Math.Round(CDbl(g(i)), 5))
+                g(i) = Math.Round(g(i), 5)
             End If
 
             'Ricavo l'angolo Fi ed il c della base
