@@ -85,9 +85,9 @@ Module ModuloMain
 	Public sviluppoL As Single
 
 	'variabili CreMultistrato
-	Public psp(6) As Single
-	Public aa(6) As Single
-	Public coes(6) As Single
+	Public psp(strati) As Single
+	Public aa(strati) As Single
+	Public coes(strati) As Single
 
 	Public datiGenerali(5) As String
 

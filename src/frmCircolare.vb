@@ -159,8 +159,8 @@ Friend Class frmCircolare
                     End If
                 End If
 
-                If CSng(txtNsezioni.Text) > 300 Then
-                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", MsgBoxStyle.Critical, "PEFS")
+                If CSng(txtNsezioni.Text) > Nsezioni Then
+                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & Nsezioni & ".", MsgBoxStyle.Critical, "PEFS")
                     With txtNsezioni
                         .SelectAll()
                         .Focus()

@@ -44,7 +44,7 @@ Friend Class frmHelpElenco0
         Case 28 : msg = "DDE time out"
         Case 29 : msg = "DDE transaction failed"
         Case 30 : msg = "DDE busy"
-        Case 31 : msg = "No association for file extension"
+        Case SE_ERR_NOASSOC : msg = "No association for file extension"
         Case 11 : msg = "Invalid EXE file or error in EXE image"
         Case Else : msg = "Errore sconosciuto"
       End Select

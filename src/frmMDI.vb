@@ -168,7 +168,7 @@ Friend Class frmMDI
                 commento = currentRow(0)
 
                 ' The soil table always has exactly 6 rows, whatever the number of sections.
-                For j = 1 To 6
+                For j = 1 To strati
                     currentRow = MyReader.ReadFields
                     ii = Val(currentRow(0))
                     psp(j) = Val(currentRow(1))
@@ -317,7 +317,7 @@ errore:
             Next
             '   scrivi terreni
             fw.WriteLine("""TERRENI: n, Y, ø'k, c'k""")
-            For j = 1 To 6
+            For j = 1 To strati
                 fw.WriteLine(Str(j) & " , " & Str(psp(j)) & " , " & Str(aa(j)) & " , " & Str(coes(j)))
             Next
             '   scrivi stratigrafia
@@ -393,7 +393,7 @@ Errore:
             Next
             '   scrivi terreni
             fw.WriteLine("""TERRENI: n, Y, ø'k, c'k""")
-            For j = 1 To 6
+            For j = 1 To strati
                 fw.WriteLine(Str(j) & " , " & Str(psp(j)) & " , " & Str(aa(j)) & " , " & Str(coes(j)))
             Next
             '   scrivi stratigrafia
@@ -537,7 +537,7 @@ Errore:
         n = 0
         MX = 0
         MZ = 0
-        For j = 1 To 300
+        For j = 1 To Nsezioni
             X(j) = 0
             za(j) = 0
             zb(j) = 0
@@ -550,14 +550,14 @@ Errore:
             zs6(j) = 0
         Next
 
-        For j = 1 To 299
+        For j = 1 To Nsezioni - 1
             g(j) = 0
             Fi(j) = 0
             c(j) = 0
             qq(j) = 0
         Next
 
-        For j = 1 To 6
+        For j = 1 To strati
             psp(j) = 0
             aa(j) = 0
             coes(j) = 0

@@ -87,8 +87,8 @@ Friend Class frmQualsiasi
                         Exit Sub
                     End If
                 End If
-                If CSng(txtNsezioni.Text) > 300 Then
-                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & 300 & ".", MsgBoxStyle.Critical, "PEFS")
+                If CSng(txtNsezioni.Text) > Nsezioni Then
+                    MsgBox("Attenzione, il numero massimo di sezioni di calcolo è pari a " & Nsezioni & ".", MsgBoxStyle.Critical, "PEFS")
                     txtNsezioni.SelectAll()
                     txtNsezioni.Focus()
                     cmdOK.Enabled = False

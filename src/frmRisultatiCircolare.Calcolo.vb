@@ -388,7 +388,7 @@ gesterrore:
             objWriter.WriteLine("c'k  = coesione caratteristica del terreno (daN/cm^2-bar)")
             objWriter.WriteLine("")
             objWriter.WriteLine("Strato n.     Yt         ø'k        c'k")
-            For i = 1 To 6
+            For i = 1 To strati
                 ' Only layers with a positive unit weight are listed.
                 If psp(i) > 0 Then
                     Dim MODULO As String = "{0,9:##0}{1,10:#0.000000}{2,10:##0.00}{3,10:##0.00}"

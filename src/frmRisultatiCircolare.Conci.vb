@@ -16,7 +16,7 @@ Partial Friend Class frmRisultatiCircolare
 
     Private Sub RicalcolaConci()
         Dim Ds As Single
-        Dim p(6) As Single
+        Dim p(strati) As Single
         Dim m As Short
 
         '---------------------------------------------------------------------
@@ -54,7 +54,7 @@ Partial Friend Class frmRisultatiCircolare
             p(4) = (zs4(i + 1) + zs4(i)) / 2
             p(5) = (zs5(i + 1) + zs5(i)) / 2
             p(6) = (zs6(i + 1) + zs6(i)) / 2
-            For m = 1 To 6
+            For m = 1 To strati
                 If psp(m) = 0 Then GoTo 310
                 ' Counts whole units j from 0 to prof, and adds psp(m) once for each j inside
                 ' both the slice span and layer m, each taken from its start up to, not
@@ -80,7 +80,7 @@ Partial Friend Class frmRisultatiCircolare
                 g(i) = pc / Area
                 g(i) = System.Math.Round(g(i), 5)
             End If
-            For m = 1 To 6
+            For m = 1 To strati
                 If psp(m) = 0 Then GoTo 330
                 ' A mid-depth lying exactly on a boundary matches two layers, and the later
                 ' layer wins. If no loaded layer matches, Fi(i) and c(i) keep their earlier

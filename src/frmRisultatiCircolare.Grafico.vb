@@ -30,7 +30,7 @@ Partial Friend Class frmRisultatiCircolare
 		
 		' UltimoStrato ends as the highest layer index with psp > 0. Layers with psp = 0 cannot be
 		' picked for editing.
-		For i = 1 To 6 
+		For i = 1 To strati
 			If ModuloMain.psp(i) > 0 Then ModuloMain.UltimoStrato = i
 			If ModuloMain.psp(i) = 0 Then optStrato(i).Enabled = False
 		Next i
@@ -94,7 +94,7 @@ Partial Friend Class frmRisultatiCircolare
 		' Dragging edits the section only if one of the surface options is checked. Otherwise
 		' clicks just select a vertex.
 		If optPendio.Checked = True Or optFalda.Checked = True Then ModificaDisegno = True
-		For i = 1 To 6
+		For i = 1 To strati
 			If optStrato(i).Checked = True Then ModificaDisegno = True
 		Next 
 		' The fields typed for the current vertex are saved before another is picked.

@@ -2,29 +2,29 @@
 	Inherits System.Windows.Forms.Form
 
 	'ROUTINE PER IL CALCOLO CON METODO BISHOP PER SUPERFICI CIRCOLARI E LINEARI
-	Dim hw(299) As Single 'altezza della falda rispetto al piano campagna
+	Dim hw(Nsezioni - 1) As Single 'altezza della falda rispetto al piano campagna
 	''' <summary>
 	''' Each per-slice array holds 300 entries, indices 0 to 299. A slice index outside that range
 	''' raises IndexOutOfRangeException.
 	''' </summary>
-	Dim teta(299) As Single 'angolo tra la falda e l'orizzontale
-	Dim fr(299) As Single 'angolo di attrito dei singoli conci
-	Dim fs(299) As Single
-	Dim u(299) As Single
-	Dim hm(299) As Single 'ALTEZZA DI CIASCUN CONCIO COMPRESA TRA EVENTUALE FALDA E SUPERFICIE
-	Dim W(299) As Single
-	Dim SA(299) As Single
-	Dim UU(299) As Single
-	Dim TC(299) As Single
-	Dim SS(299) As Single
-	Dim ma(299) As Single
-	Dim dx(299) As Single
-	Dim l(299) As Single
+	Dim teta(Nsezioni - 1) As Single 'angolo tra la falda e l'orizzontale
+	Dim fr(Nsezioni - 1) As Single 'angolo di attrito dei singoli conci
+	Dim fs(Nsezioni - 1) As Single
+	Dim u(Nsezioni - 1) As Single
+	Dim hm(Nsezioni - 1) As Single 'ALTEZZA DI CIASCUN CONCIO COMPRESA TRA EVENTUALE FALDA E SUPERFICIE
+	Dim W(Nsezioni - 1) As Single
+	Dim SA(Nsezioni - 1) As Single
+	Dim UU(Nsezioni - 1) As Single
+	Dim TC(Nsezioni - 1) As Single
+	Dim SS(Nsezioni - 1) As Single
+	Dim ma(Nsezioni - 1) As Single
+	Dim dx(Nsezioni - 1) As Single
+	Dim l(Nsezioni - 1) As Single
 	''' <summary>
 	''' Unlike the per-slice arrays, fcal and ccal hold 301 entries each, indices 0 to 300.
 	''' </summary>
-	Dim fcal(300) As Single 'Angolo di attrito calcolato
-	Dim ccal(300) As Single 'ANGOLO CALCOLATO
+	Dim fcal(Nsezioni) As Single 'Angolo di attrito calcolato
+	Dim ccal(Nsezioni) As Single 'ANGOLO CALCOLATO
 	Dim passo As Single
 	Dim sezione, pagina As Short
 	Dim ModificaDisegno As Boolean 'Booleana che indica se è possibile modificare la figura

@@ -330,7 +330,7 @@ err_salva:
                 ' that lies in layer ips, from its top boundary up to, not including, its bottom
                 ' one, so each level counts once. Example: one layer with psp = 2 covering y = 10
                 ' to z = 20 gives 10 levels, Fm = 20, and with m = 10, g = 2.
-                For ips = 1 To 6
+                For ips = 1 To strati
                     ' Layers with psp = 0 add nothing and are skipped.
                     If psp(ips) = 0 Then
                     Else
@@ -355,7 +355,7 @@ err_salva:
                 ' Replaces Fi(i) and c(i) with aa and coes of the layer whose range contains z.
                 ' This overwrites the values typed on the form. If no layer with nonzero psp
                 ' contains z, the stored values are kept.
-                For ipsx = 1 To 6
+                For ipsx = 1 To strati
                     If psp(ipsx) = 0 Then
                     Else
                         '//scelta del punto i per la media tra angoli di attrito e coesione efficace

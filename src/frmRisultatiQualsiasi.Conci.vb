@@ -297,7 +297,7 @@ gestioneerrore:
             zs(5) = (zs5(i + 1) + zs5(i)) / 2.0
             zs(6) = (zs6(i + 1) + zs6(i)) / 2.0
 
-            For k = 1 To 6
+            For k = 1 To strati
                 ' Layers with psp = 0 are treated as absent and skipped.
                 If psp(k) = 0 Then GoTo a317
                 ' Layer weights are sampled at every whole-cm depth from 0 to a3. Only depths
@@ -323,7 +323,7 @@ a317:
             End If
 
             'Ricavo l'angolo Fi ed il c della base
-            For k = 1 To 6
+            For k = 1 To strati
                 If psp(k) = 0 Then GoTo a339
                 ' h1 è l'altezza del concio
                 If (zs(k) >= zb1) And (zs(k - 1) <= zb1) Then

@@ -27,7 +27,7 @@ Partial Friend Class frmRisultatiQualsiasi
 
         ' UltimoStrato ends as the highest layer with psp > 0. Layers with psp = 0 cannot be
         ' selected for editing.
-        For i = 1 To 6
+        For i = 1 To strati
             If psp(i) > 0 Then UltimoStrato = i
             If psp(i) = 0 Then optStrato(i).Enabled = False
         Next i
@@ -70,7 +70,7 @@ Partial Friend Class frmRisultatiQualsiasi
        Or optSuperficie.Checked = True _
        Or optFalda.Checked = True Then ModificaDisegno = True
 
-        For i = 1 To 6
+        For i = 1 To strati
             If optStrato(i).Checked = True Then ModificaDisegno = True
         Next i
 

@@ -187,7 +187,7 @@ Partial Class frmRisultatiQualsiasi
 
             Dim Riga As String
             utfFile.WriteLine("Strato n.     Yt         ø'k        c'k")
-            For i = 1 To 6
+            For i = 1 To strati
                 If psp(i) > 0 Then
                     ' psp, aa and coes are read at indexes 1 to 6, so each must have an upper
                     ' bound of at least 6. A layer is listed only when its psp is positive. Yt

@@ -85,7 +85,7 @@ Option Explicit On
 	''' Each bound is the upper index. The 299 arrays hold 300 values (0 to 299), fcal and ccal hold
 	''' 301 (0 to 300), and zs holds 7 (0 to 6). All are Single.
 	''' </summary>
-	Dim hw(299), teta(299), fr(299), fs(299), u(299), hm(299), W(299), SA(299), UU(299), TC(299), SS(299), ma(299), dx(299), l(299), zs(6), fcal(300), ccal(300) As Single
+	Dim hw(Nsezioni - 1), teta(Nsezioni - 1), fr(Nsezioni - 1), fs(Nsezioni - 1), u(Nsezioni - 1), hm(Nsezioni - 1), W(Nsezioni - 1), SA(Nsezioni - 1), UU(Nsezioni - 1), TC(Nsezioni - 1), SS(Nsezioni - 1), ma(Nsezioni - 1), dx(Nsezioni - 1), l(Nsezioni - 1), zs(strati), fcal(Nsezioni), ccal(Nsezioni) As Single
 	Dim Xmin, Zmin, Xmax, Zmax, dimX, dimZ As Single
 
 End Class

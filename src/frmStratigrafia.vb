@@ -45,7 +45,7 @@ salva()
 		If OKsalva = False Then Exit Sub
 		cont = cont + 1
 		' cont stays within 1 to 6. Pressing forward on layer 6 saves it and shows it again.
-		If cont > 6 Then cont = 6
+		If cont > strati Then cont = strati
 		lettura()
 	End Sub
 	
@@ -69,16 +69,16 @@ salva()
 		j = 0
 		' Only layers with a positive unit weight are counted, so layers saved as zeros do not
 		' count.
-		For i = 1 To 6
+		For i = 1 To strati
 			If psp(i) > 0 Then j = j + 1
 		Next i
 		If j = 0 Then
-			MsgBox("Non è presente alcuno strato ", 16, "PEFS")
+			MsgBox("Non è presente alcuno strato ", MsgBoxStyle.Critical, "PEFS")
 			Exit Sub
 		ElseIf j = 1 Then 
-			MsgBox("E' presente soltanto uno strato", 64, "PEFS")
+			MsgBox("E' presente soltanto uno strato", MsgBoxStyle.Information, "PEFS")
 		ElseIf j > 1 Then 
-			MsgBox("Sono presenti N." & CStr(j) & " strati in archivio ", 64, "PEFS")
+			MsgBox("Sono presenti N." & CStr(j) & " strati in archivio ", MsgBoxStyle.Information, "PEFS")
 		End If
 		
 		If superficie = 1 Then
@@ -105,7 +105,7 @@ salva()
 			' Values above 1 are refused and not stored, so psp keeps its earlier value for this
 			' layer.
 			If CSng(txtPesoSp.Text) > 1 Then
-				MsgBox("Attenzione, Peso specifico troppo elevato", 16, "PEFS")
+				MsgBox("Attenzione, Peso specifico troppo elevato", MsgBoxStyle.Critical, "PEFS")
 				txtPesoSp.SelectAll()
 				txtPesoSp.Focus()
 			Else
@@ -123,7 +123,7 @@ salva()
 		Else
 			ErrorProvider.SetError(txtAngoloCar, "")
 			If CSng(txtAngoloCar.Text) > 80 Then
-				MsgBox("Attenzione angolo troppo elevato ", 16, "PEFS")
+				MsgBox("Attenzione angolo troppo elevato ", MsgBoxStyle.Critical, "PEFS")
 				txtAngoloCar.SelectAll()
 				txtAngoloCar.Focus()
 			Else
@@ -141,7 +141,7 @@ salva()
 		Else
 			ErrorProvider.SetError(txtCoesione, "")
 			If CSng(txtCoesione.Text) > 10 Then
-				MsgBox("Attenzione, coesione troppo elevata ", 16, "PEFS")
+				MsgBox("Attenzione, coesione troppo elevata ", MsgBoxStyle.Critical, "PEFS")
 				txtCoesione.SelectAll()
 				txtCoesione.Focus()
 			Else
@@ -223,7 +223,7 @@ lblStrato.Text = CStr(cont)
         Else
 
             If CSng(txtAngoloCar.Text) = 0 And CSng(txtCoesione.Text) = 0 Then
-                MsgBox("Attenzione, dati mancanti.", 16, "PEFS")
+                MsgBox("Attenzione, dati mancanti.", MsgBoxStyle.Critical, "PEFS")
                 OKsalva = False
                 Exit Sub
             End If
@@ -231,7 +231,7 @@ lblStrato.Text = CStr(cont)
 
         ' A value over a field's limit, refused by its Validating handler, is refused here too.
         If CSng(txtPesoSp.Text) > 1 Or CSng(txtAngoloCar.Text) > 80 Or CSng(txtCoesione.Text) > 10 Then
-            MsgBox("Attenzione, valori oltre i limiti ammessi.", 16, "PEFS")
+            MsgBox("Attenzione, valori oltre i limiti ammessi.", MsgBoxStyle.Critical, "PEFS")
             OKsalva = False
             Exit Sub
         End If
@@ -243,7 +243,7 @@ lblStrato.Text = CStr(cont)
         Exit Sub
 ' On a conversion error the message is shown and OKsalva is False, so forward, back and OK stay here.
 ErrHandler:
-        MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", 16, "SISMUR")
+        MsgBox("Errore N." & Str(Err.Number) & " Descrizione: " & Err.Description & ".", MsgBoxStyle.Critical, "SISMUR")
         OKsalva = False
 
 	End Sub
