@@ -17,7 +17,7 @@ Friend Class frmQualsiasi
     End Sub
 	
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-		Dim i, incrementoX, incrementoZ As Single
+		Dim incrementoX As Single
 		Dim k As Short
 		
         n = CShort(txtNsezioni.Text)

@@ -7,7 +7,7 @@ Partial Friend Class frmRisultatiCircolare
         On Error GoTo gesterrore
         Dim ttt(), fcs() As Single
         Dim b, cRid, hc, Y, nn, Fs_new, Fs_old As Single
-        Dim u1, u2, g1, qq1, y1, y2 As Single
+        Dim u1, u2, g1, qq1 As Single
         ReDim ttt(n - 1)
         ReDim fcs(n - 1)
         Fs_old = 1
@@ -23,8 +23,6 @@ Iterazione:
             hm(i) = (zb(i + 1) + zb(i) - za(i + 1) - za(i)) / 2
             hm(i) = System.Math.Round(hm(i))
             hc = hm(i)
-            y1 = Int((za(i + 1) + za(i)) / 2)
-            y2 = Int((zb(i + 1) + zb(i)) / 2)
             ' u is the water height above the slip base, clamped to 0..hm so it never exceeds the
             ' slice. hw is water standing above the ground surface, never negative. The z values
             ' grow downward, so zb - za is the slice thickness.
@@ -173,7 +171,6 @@ gesterrore:
         On Error GoTo gesterrore
         Dim xc, yc, zc As Single
         Dim alfa, H1 As Single
-        Dim rr As Single = raggio
         ' With rm as half the chord, cm is the distance from the centre to the chord and H1 the
         ' arc's rise above it. For example, raggio 500 and rm 300 give cm 400 and H1 100.
         cm = Math.Sqrt(raggio ^ 2 - rm ^ 2)

@@ -15,7 +15,6 @@ Partial Friend Class frmRisultatiCircolare
     '	zs1...6			quota piano di campagna originario o superfici dei livelli i in funzione di x
 
     Private Sub RicalcolaConci()
-        Dim Ds As Single
         Dim p(strati) As Single
         Dim m As Short
 
@@ -27,7 +26,6 @@ Partial Friend Class frmRisultatiCircolare
 
         'CALCOLO AREA CONCIO E CARICHI AGENTI SULLE FACCE
         For i = 1 To ModuloMain.n - 1
-            Ds = X(i + 1) - X(i)
             hm(i) = (zb(i + 1) + zb(i) - za(i + 1) - za(i)) / 2
             ' Math.Round rounds halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
             hm(i) = System.Math.Round(hm(i))
@@ -40,14 +38,12 @@ Partial Friend Class frmRisultatiCircolare
             If u(i) < 0 Then u(i) = 0 ' u positive only
             ' This clamp runs after the zero clamp, so a negative hm leaves u(i) negative.
             If u(i) > hm(i) Then u(i) = hm(i) ' only if under the lower profile
-            Dim U_ As Single = u(i)
             hw(i) = (za(i + 1) + za(i) - zu(i + 1) - zu(i)) / 2
             If hw(i) < 0 Then hw(i) = 0 'Hw positive only
-            Dim h_ As Single = hw(i)
             'CALCOLO CARICO ESTERNO LONGITUDINALE ED AGENTE PARALLELAMENTE ALLA BASE
             Dim pc As Single = 0
             'PROFONDITA' ALLA MEZZERIA DEL CONCIO
-            Dim prof As Single = Int(Yhbaricentro / 1)
+            Dim prof As Single = Int(Yhbaricentro)
             p(1) = (zs1(i + 1) + zs1(i)) / 2
             p(2) = (zs2(i + 1) + zs2(i)) / 2
             p(3) = (zs3(i + 1) + zs3(i)) / 2
@@ -62,12 +58,12 @@ Partial Friend Class frmRisultatiCircolare
                 ' of 2..5 inside layer 0..10 adds 3 × psp(m). A negative prof runs no steps, and
                 ' prof above 32767 makes CShort overflow.
                 For j = 0 To CShort(prof)
-                    Dim h As Single = 1 * j
+                    Dim h As Single = j
                     If h >= Ystbaricentro And h < Yhbaricentro Then
                         ' p(0) is never assigned and stays 0, so layer 1 spans from 0 up to
                         ' p(1).
                         If h >= p(m - 1) And h < p(m) Then
-                            pc = pc + psp(m) * 1
+                            pc = pc + psp(m)
                         End If
                     End If
                 Next j

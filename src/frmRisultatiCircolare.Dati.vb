@@ -378,10 +378,8 @@ Err_cmdCalcolaCoefficiente_Click:
 
         rm = rm * 10 + 10
 
-        ' These two lines leave raggio equal to rm. The loop adds 50 before each pass, so the
-        ' first radius tested is rm+50.
-        raggio = rm + 50
-        raggio = raggio - 50
+        ' The loop adds 50 before each pass, so the first radius tested is rm+50.
+        raggio = rm
 
         Do While j <> 1
 

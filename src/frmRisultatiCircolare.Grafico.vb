@@ -74,7 +74,7 @@ Partial Friend Class frmRisultatiCircolare
 	Private Sub Grafico_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Grafico.MouseDown
 		
 		Dim XB As Single
-		Dim xclick, zclick As Single
+		Dim xclick As Single
 		Dim l As Short
 		
 		l = ModuloMain.n
@@ -85,10 +85,8 @@ Partial Friend Class frmRisultatiCircolare
 		' world x = 400 * 520 / 300 - 20 ≈ 673 for pixel 400.
 		If Grafico.Width / Grafico.Height > dimX / dimZ Then
 			xclick = (eventArgs.X * dimZ / Grafico.Height) - ModuloMain.MX / 50
-			zclick = (eventArgs.Y * dimZ / Grafico.Height) - ModuloMain.MZ / 50
 		Else 
 			xclick = (eventArgs.X * dimX / Grafico.Width) - ModuloMain.MX / 50
-			zclick = (eventArgs.Y * dimX / Grafico.Width) - ModuloMain.MZ / 50
 		End If
 		
 		' Dragging edits the section only if one of the surface options is checked. Otherwise
@@ -245,18 +243,6 @@ Partial Friend Class frmRisultatiCircolare
 	
 	Private Sub Grafico_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Grafico.MouseUp
 		
-		Dim xclick As Single
-		Dim zclick As Single
-		
-		
-		If Grafico.Width / Grafico.Height > dimX / dimZ Then
-			xclick = (eventArgs.X * dimZ / Grafico.Height) - ModuloMain.MX / 50
-			zclick = (eventArgs.Y * dimZ / Grafico.Height) - ModuloMain.MZ / 50
-		Else 
-			xclick = (eventArgs.X * dimX / Grafico.Width) - ModuloMain.MX / 50
-			zclick = (eventArgs.Y * dimX / Grafico.Width) - ModuloMain.MZ / 50
-		End If
-		
 		If ModificaDisegno = True Then
 			For i = 1 To ModuloMain.n - 1
 				' Values for the slice between verticals i and i+1 are averages of its two edges.
@@ -287,7 +273,7 @@ Partial Friend Class frmRisultatiCircolare
 		Dim Dim_Foglio As Single
 		Dim br As Graphics = e.Graphics
 		Dim fontTesto, fontGrigliaInterna, fontIndici As Font
-		Dim myPenGrid, myPenGrigliaInterna, myPenGridFalda, myPenAlfa, myPenPt, myPenPc, myPenNero As Pen
+		Dim myPenGrigliaInterna, myPenAlfa, myPenPt, myPenPc, myPenNero As Pen
 		Dim myBrushNeroTesto As SolidBrush
 		Dim myBrushTestoFalda As SolidBrush
 		
@@ -308,9 +294,7 @@ Partial Friend Class frmRisultatiCircolare
 		br.ScaleTransform(Dim_Foglio, Dim_Foglio)
 		br.TranslateTransform(ModuloMain.MX / 50, ModuloMain.MZ / 50)
 
-		myPenGrid = New Pen(Color.Gray, 1)
 		myPenGrigliaInterna = New Pen(Color.LightGray, 1)
-		myPenGridFalda = New Pen(Color.DarkGray, 1)
 		myPenAlfa = New Pen(Color.RoyalBlue, 1)
 		myPenPt = New Pen(Color.Red, 1)
 		myPenPc = New Pen(Color.MediumSeaGreen, 1)
@@ -424,8 +408,6 @@ Partial Friend Class frmRisultatiCircolare
 
 		End If
 
-		myPenGrid.Dispose()
-		myPenGridFalda.Dispose()
 		myPenAlfa.Dispose()
 		myPenPt.Dispose()
 		myPenPc.Dispose()

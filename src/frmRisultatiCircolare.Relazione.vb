@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmRisultatiCircolare
     Inherits System.Windows.Forms.Form
 

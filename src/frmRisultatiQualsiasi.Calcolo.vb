@@ -319,7 +319,7 @@ err_salva:
                 hwm = hw(i)
                 '//ps c fi media
                 Fm = 0 'sommatoria dei pesi specifici dei tratti intercettati zs
-                v1 = Int(z / 1)
+                v1 = Int(z)
                 zs(1) = (zs1(i + 1) + zs1(i)) / 2
                 zs(2) = (zs2(i + 1) + zs2(i)) / 2
                 zs(3) = (zs3(i + 1) + zs3(i)) / 2
@@ -335,10 +335,10 @@ err_salva:
                     If psp(ips) = 0 Then
                     Else
                         For j = 0 To v1
-                            punto = 1 * j
+                            punto = j
                             If punto >= y And punto < z Then   'se il punto ricade nella sezione del concio
                                 If punto >= zs(ips - 1) And punto < zs(ips) Then   'se il punto ricade nella sezione del layer analizzato
-                                    Fm = Fm + psp(ips) * 1
+                                    Fm = Fm + psp(ips)
                                 End If
                             End If
                         Next j

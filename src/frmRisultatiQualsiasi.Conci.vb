@@ -240,9 +240,9 @@ gestioneerrore:
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub RicalcolaConci()
-        Dim zq, dx1, h1, haa As Single
+        Dim zq, h1 As Single
         Dim k As Short
-        Dim a3, h11, ua, za1, zb1 As Single
+        Dim a3, h11, za1, zb1 As Single
 
         ' ##################################################
         ' Ricalcolo dei valori dei conci della superficie
@@ -258,7 +258,6 @@ gestioneerrore:
         ' Calcolo altezza falda, altezza media e forze acqua, per ogni concio
         For i = 1 To n - 1
             ' Calcolo altezza media del concio
-            dx1 = X(i + 1) - X(i) ' Larghezza verticale del concio
             ' This is the mean of zb − za over the two sections, positive only where zb exceeds
             ' za. For example, za 100 and 110 with zb 300 and 320 give 205.
             hm(i) = ((zb(i + 1) + zb(i) - za(i + 1)) - za(i)) / 2.0
@@ -274,12 +273,10 @@ gestioneerrore:
             ' Se l'altezza della falda è negativa metto a 0 altrimenti metto l'altezza del concio
             If u(i) < 0 Then u(i) = 0
             If u(i) > hm(i) Then u(i) = hm(i)
-            ua = u(i)
             'Calcolo sovraccarico colonna acqua sopra il pendio, hw
             hw(i) = ((za(i + 1) + za(i)) - zu(i + 1)) - zu(i)
             hw(i) = hw(i) / 2.0
             If hw(i) < 0 Then hw(i) = 0                 ' Se hw negativo lo metto a 0
-            haa = hw(i)
             '-------------------------------------------------------
             '------------------------------------------------------------------------
             ' Modifica effettuata con la gestione della variabilità dell'altezza
@@ -288,7 +285,7 @@ gestioneerrore:
             ' restituiti dei valori conformi al caso senza analisi Boz dello strato
             '------------------------------------------------------------------------
             zq = 0
-            a3 = Int(zb1 / 1)
+            a3 = Int(zb1)
             'Salvo nella zs(k) la quota media relativa dell'inizio dello strato k-esimo in asse al concio)
             zs(1) = (zs1(i + 1) + zs1(i)) / 2.0
             zs(2) = (zs2(i + 1) + zs2(i)) / 2.0
@@ -305,9 +302,9 @@ gestioneerrore:
                 ' is a sum over 1-cm steps. Both ranges include their ends. j is Short, so an a3
                 ' above 32767 overflows.
                 For j = 0 To a3 Step 1
-                    h11 = 1 * j
+                    h11 = j
                     If h11 >= za1 And h11 <= zb1 Then
-                        If h11 >= zs(k - 1) And h11 <= zs(k) Then zq = zq + psp(k) * 1
+                        If h11 >= zs(k - 1) And h11 <= zs(k) Then zq = zq + psp(k)
                     End If
                 Next j
 a317:

@@ -51,17 +51,15 @@ Partial Friend Class frmRisultatiQualsiasi
         Me.Close()
     End Sub
     Private Sub Grafico_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Grafico.MouseDown
-        Dim xg, Sx, Sy As Single
+        Dim xg, Sx As Single
 
         ' Pixel-to-model mapping must match the scale and offset used in Grafico_Paint. The side
         ' that limits the fit sets one scale for both axes. Example: width 520 px, dimX 1040 gives
         ' pixel 260 -> 260*2-20 = 500.
         If (Grafico.Width / Grafico.Height) > (dimX / dimZ) Then
             Sx = (eventArgs.X * dimZ / Grafico.Height) - (MX / 50)
-            Sy = (eventArgs.Y * dimZ / Grafico.Height) - (MZ / 50)
         Else
             Sx = (eventArgs.X * dimX / Grafico.Width) - (MX / 50)
-            Sy = (eventArgs.Y * dimX / Grafico.Width) - (MZ / 50)
         End If
 
         ' Dragging only edits when a profile or layer option is selected. MouseUp clears this
@@ -176,16 +174,6 @@ Partial Friend Class frmRisultatiQualsiasi
 
     End Sub
     Private Sub Grafico_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Grafico.MouseUp
-        Dim Sx, Sy As Single
-
-        If (Grafico.Width / Grafico.Height) > (dimX / dimZ) Then
-            Sx = (eventArgs.X * dimZ / Grafico.Height) - (MX / 50)
-            Sy = (eventArgs.Y * dimZ / Grafico.Height) - (MZ / 50)
-        Else
-            Sx = (eventArgs.X * dimX / Grafico.Width) - (MX / 50)
-            Sy = (eventArgs.Y * dimX / Grafico.Width) - (MZ / 50)
-        End If
-
         If ModificaDisegno = True Then
 
             For i = 1 To n - 1
@@ -224,9 +212,7 @@ Partial Friend Class frmRisultatiQualsiasi
         gr.ScaleTransform(ScalaFattore, ScalaFattore)
         gr.TranslateTransform(MX / 50, MZ / 50)
 
-        Dim GrayPen As New Pen(Color.Gray, 1)
         Dim PenMin As New Pen(Color.LightGray, 1)
-        Dim PenMed As New Pen(Color.DarkGray, 1)
         Dim PenF As New Pen(Color.RoyalBlue, 1)
         Dim PenZ As New Pen(Color.Red, 1)
         Dim PenZ2 As New Pen(Color.MediumSeaGreen, 1)
@@ -331,7 +317,7 @@ Partial Friend Class frmRisultatiQualsiasi
             gr.DrawString(cont, fontConci, w, X(cont), zb(cont))
         End If
 
-        GrayPen.Dispose() : PenMed.Dispose() : PenF.Dispose() : PenZ.Dispose() : PenZ2.Dispose()
+        PenF.Dispose() : PenZ.Dispose() : PenZ2.Dispose()
         PenMin.Dispose() : PenN.Dispose() : m.Dispose() : q.Dispose() : fontConci.Dispose() : w.Dispose() : c.Dispose()
 
         Exit Sub

@@ -153,9 +153,7 @@ err_cmdImpostaStampante_Click:
         Dim fHt2 As Single = fnt2.GetHeight(e.Graphics)
         'assing some variables to determine margin placement
         Dim leftMargin As Single = e.MarginBounds.Left
-        Dim rightMargin As Single = e.MarginBounds.Right
         Dim topMargin As Single = e.MarginBounds.Top
-        Dim bottomMargin As Single = e.MarginBounds.Bottom
 
         'Formatta la prima pagina
         yPos = CShort(topMargin + 80)
@@ -308,14 +306,11 @@ err_cmdImpostaStampante_Click:
         Dim LENGTHbz As Single
         Dim pageHeight As Single
         Dim pageWidth As Single
-        Dim rightMargin As Single
         Dim leftMargin As Single
         Dim topMargin As Single
-        Dim bottomMargin As Single
         Dim line As String = Nothing
         Dim size As SizeF
         Dim fil_grigia, mg, mgr, mr, mg2 As Pen
-        Dim mb As Pen
         Dim msc As Pen
 
         'Dimensiona i dati in X e Z e distanza dai bordi della pagina
@@ -328,9 +323,7 @@ err_cmdImpostaStampante_Click:
 
         'Dimensiona i margin placement
         leftMargin = e.MarginBounds.Left
-        rightMargin = e.MarginBounds.Right
         topMargin = e.MarginBounds.Top
-        bottomMargin = e.MarginBounds.Bottom
         pageHeight = e.MarginBounds.Height
         pageWidth = e.MarginBounds.Width
 
@@ -358,7 +351,6 @@ err_cmdImpostaStampante_Click:
         mgr = New Pen(Color.Blue, 1)
         mr = New Pen(Color.Red, 1)
         mg = New Pen(Color.Green, 1)
-        mb = New Pen(Color.Black, 1)
         mg2 = New Pen(Color.LightGray, 1)
 
         'create font
@@ -450,7 +442,6 @@ err_cmdImpostaStampante_Click:
         mgr.Dispose()
         mr.Dispose()
         mg.Dispose()
-        mb.Dispose()
         mg2.Dispose()
         fnt.Dispose()
         fntX.Dispose()
