@@ -15,7 +15,7 @@ Partial Friend Class frmRisultatiCircolare
     '	zs1...6			quota piano di campagna originario o superfici dei livelli i in funzione di x
 
     Private Sub RicalcolaConci()
-        Dim p(strati) As Single
+        Dim zs(strati) As Single
         Dim m As Short
 
         '---------------------------------------------------------------------
@@ -44,12 +44,12 @@ Partial Friend Class frmRisultatiCircolare
             Dim pc As Single = 0
             'PROFONDITA' ALLA MEZZERIA DEL CONCIO
             Dim prof As Single = Int(Yhbaricentro)
-            p(1) = (zs1(i + 1) + zs1(i)) / 2
-            p(2) = (zs2(i + 1) + zs2(i)) / 2
-            p(3) = (zs3(i + 1) + zs3(i)) / 2
-            p(4) = (zs4(i + 1) + zs4(i)) / 2
-            p(5) = (zs5(i + 1) + zs5(i)) / 2
-            p(6) = (zs6(i + 1) + zs6(i)) / 2
+            zs(1) = (zs1(i + 1) + zs1(i)) / 2
+            zs(2) = (zs2(i + 1) + zs2(i)) / 2
+            zs(3) = (zs3(i + 1) + zs3(i)) / 2
+            zs(4) = (zs4(i + 1) + zs4(i)) / 2
+            zs(5) = (zs5(i + 1) + zs5(i)) / 2
+            zs(6) = (zs6(i + 1) + zs6(i)) / 2
             For m = 1 To strati
                 If psp(m) = 0 Then GoTo 310
                 ' Counts whole units j from 0 to prof, and adds psp(m) once for each j inside
@@ -60,9 +60,9 @@ Partial Friend Class frmRisultatiCircolare
                 For j = 0 To CShort(prof)
                     Dim h As Single = j
                     If h >= Ystbaricentro And h < Yhbaricentro Then
-                        ' p(0) is never assigned and stays 0, so layer 1 spans from 0 up to
-                        ' p(1).
-                        If h >= p(m - 1) And h < p(m) Then
+                        ' zs(0) is never assigned and stays 0, so layer 1 spans from 0 up to
+                        ' zs(1).
+                        If h >= zs(m - 1) And h < zs(m) Then
                             pc = pc + psp(m)
                         End If
                     End If
@@ -81,7 +81,7 @@ Partial Friend Class frmRisultatiCircolare
                 ' A mid-depth lying exactly on a boundary matches two layers, and the later
                 ' layer wins. If no loaded layer matches, Fi(i) and c(i) keep their earlier
                 ' values.
-                If p(m) >= Yhbaricentro And p(m - 1) <= Yhbaricentro Then
+                If zs(m) >= Yhbaricentro And zs(m - 1) <= Yhbaricentro Then
                     Fi(i) = aa(m)
                     c(i) = coes(m)
                 End If

@@ -75,9 +75,6 @@ Partial Friend Class frmRisultatiCircolare
 		
 		Dim XB As Single
 		Dim xclick As Single
-		Dim l As Short
-		
-		l = ModuloMain.n
 
 		
 		' This must match the scale in Grafico_Paint. When the box is relatively wider than the
@@ -98,7 +95,7 @@ Partial Friend Class frmRisultatiCircolare
 		' The fields typed for the current vertex are saved before another is picked.
 		salva()
 		XB = ModuloMain.MX
-		For i = 1 To l
+		For i = 1 To ModuloMain.n
 			' Picks the vertex nearest the floored click x. A vertex farther than MX is never
 			' chosen, and if none is closer cont keeps its old value.
 			If System.Math.Abs(ModuloMain.X(i) - Int(xclick)) < XB Then
@@ -121,10 +118,6 @@ Partial Friend Class frmRisultatiCircolare
 		Dim XB As Single
 		Dim xclick, zclick As Single
 		
-		Dim l As Short
-		
-		l = ModuloMain.n
-		
 		
 		' Same pixel-to-world mapping as in Grafico_MouseDown. Z grows downward, like screen Y.
 		If Grafico.Width / Grafico.Height > dimX / dimZ Then
@@ -140,7 +133,7 @@ Partial Friend Class frmRisultatiCircolare
 		If ModificaDisegno = True Then
 			
 			XB = ModuloMain.MX
-			For i = 1 To l
+			For i = 1 To ModuloMain.n
 				If System.Math.Abs(ModuloMain.X(i) - Int(xclick)) < XB Then
 					XB = System.Math.Abs(ModuloMain.X(i) - Int(xclick))
 					cont = i

@@ -506,7 +506,7 @@ Partial Friend Class frmRisultatiCircolare
     Private Sub cmdSalva_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSalva.Click
 
         Dim fileSelected As String = ""
-        Dim S As String
+        Dim strT As String
 
         ' Any error while reading a section file or writing the target jumps to the handler. The
         ' chosen file then keeps whatever was written before the error.
@@ -522,53 +522,53 @@ Partial Friend Class frmRisultatiCircolare
         If fileSelected = "" Then Exit Sub
 
         'copia prima pagina
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "primapagina.rtf") & Environment.NewLine
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "primapagina.rtf") & Environment.NewLine
         ' WriteAllText replaces any existing file at the chosen path. Every later step appends to
         ' it, so the order of the blocks below is the page order of the report.
-        IO.File.WriteAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        IO.File.WriteAllText(fileSelected, strT, System.Text.Encoding.UTF8)
         'add new page
         IO.File.AppendAllText(fileSelected, vbFormFeed, System.Text.Encoding.UTF8)
         'start
         IO.File.AppendAllText(fileSelected, "PEFS VERS.3.0/2019/FILE: " & NomeFileInput & Environment.NewLine & Environment.NewLine, System.Text.Encoding.UTF8)
 
         '1
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione01.rtf") & Environment.NewLine
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione01.rtf") & Environment.NewLine
         ' Each section is read from the application folder in the state its last write left it, so
         ' the section files must exist before saving. A missing one raises an error and stops the
         ' assembly at that point.
-        IO.File.AppendAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        IO.File.AppendAllText(fileSelected, strT, System.Text.Encoding.UTF8)
         'add new page
         IO.File.AppendAllText(fileSelected, vbFormFeed, System.Text.Encoding.UTF8)
         'start
         IO.File.AppendAllText(fileSelected, "PEFS VERS.3.0/2019/FILE: " & NomeFileInput & Environment.NewLine & Environment.NewLine, System.Text.Encoding.UTF8)
 
         '2
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione02.rtf") & Environment.NewLine
-        IO.File.AppendAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione02.rtf") & Environment.NewLine
+        IO.File.AppendAllText(fileSelected, strT, System.Text.Encoding.UTF8)
         'add new page
         IO.File.AppendAllText(fileSelected, vbFormFeed, System.Text.Encoding.UTF8)
         'start
         IO.File.AppendAllText(fileSelected, "PEFS VERS.3.0/2019/FILE: " & NomeFileInput & Environment.NewLine & Environment.NewLine, System.Text.Encoding.UTF8)
         '3
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione03.rtf") & Environment.NewLine
-        IO.File.AppendAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione03.rtf") & Environment.NewLine
+        IO.File.AppendAllText(fileSelected, strT, System.Text.Encoding.UTF8)
         'add new page
         IO.File.AppendAllText(fileSelected, vbFormFeed, System.Text.Encoding.UTF8)
         'start
         IO.File.AppendAllText(fileSelected, "PEFS VERS.3.0/2019/FILE: " & NomeFileInput & Environment.NewLine & Environment.NewLine, System.Text.Encoding.UTF8)
 
         '4
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione04.rtf") & Environment.NewLine
-        IO.File.AppendAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione04.rtf") & Environment.NewLine
+        IO.File.AppendAllText(fileSelected, strT, System.Text.Encoding.UTF8)
         'add new page
         IO.File.AppendAllText(fileSelected, vbFormFeed, System.Text.Encoding.UTF8)
         'start
         IO.File.AppendAllText(fileSelected, "PEFS VERS.3.0/2019/FILE: " & NomeFileInput & Environment.NewLine & Environment.NewLine, System.Text.Encoding.UTF8)
 
         '6
-        S = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione05.rtf") & Environment.NewLine
+        strT = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\" & "sezione05.rtf") & Environment.NewLine
         ' The last section is appended without a following page break or header.
-        IO.File.AppendAllText(fileSelected, S, System.Text.Encoding.UTF8)
+        IO.File.AppendAllText(fileSelected, strT, System.Text.Encoding.UTF8)
 
         Exit Sub
 

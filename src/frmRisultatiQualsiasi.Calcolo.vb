@@ -173,16 +173,13 @@ Partial Friend Class frmRisultatiQualsiasi
             eventArgs.Handled = True
         End If
     End Sub
-    ''' <summary>
-    ''' This local hw shadows the hw() array, so nothing here writes the array.
-    ''' </summary>
     Private Sub lettura()
-        Dim hw As Single
+        Dim valore As Single
         '//spessore concio
-        hw = za(cont) - zu(cont)
+        valore = za(cont) - zu(cont)
         '//pendio immerso in acqua
-        If hw < 0 Then
-            hw = 0
+        If valore < 0 Then
+            valore = 0
             lblAvviso2.Text = ""
         Else '''//pendio immerso nell'acqua
             lblAvviso2.ForeColor = System.Drawing.Color.Blue
@@ -193,7 +190,7 @@ Partial Friend Class frmRisultatiQualsiasi
         ' U shows slip surface minus water level, with 0 when the water is below the slip surface.
         If zb(cont) - zu(cont) >= 0 Then lblU.Text = zb(cont) - zu(cont)
         If zb(cont) - zu(cont) < 0 Then lblU.Text = 0
-        lblHw.Text = hw
+        lblHw.Text = valore
         txtX.Text = X(cont)
         txtZb.Text = zb(cont)
         txtZa.Text = za(cont)
@@ -271,7 +268,7 @@ err_salva:
     End Sub
     Private Sub CalcoloStabilità()
         On Error GoTo err_stab
-        Dim f, m, um, y, z, Fm, s, v, k, cr, hwm, gn, g0 As Single
+        Dim f, m, um, y, z, Fm, g1, v, k, cr, hwm, gn, g0 As Single
         Dim v1 As Single
         Dim p As Single
         Dim punto As Short
@@ -366,7 +363,7 @@ err_salva:
                     End If
                 Next ipsx
                 '//dati primitivi
-                s = g(i)
+                g1 = g(i)
                 v = qq(i)
                 '//formule c coefficienti
                 k = (3.14159 * Fi(i) / 180)
@@ -377,14 +374,14 @@ err_salva:
                 '//valori calcolati
                 fcal(i) = Math.Round(k * 180 / 3.14159, 2)
                 ccal(i) = cr
-                '////////////////////METODO DI JANBU//////////////////////////
+                '////////////////////METODO DI FELLENIUS//////////////////////////
                 If metodo = 1 Then
                     'calcolo di Dxi
                     dx(i) = Int(f)
                     'calcolo di linea Li
                     l(i) = Int(dx(i) / Math.Cos(teta(i)))
                     'calcolo di Wi
-                    W(i) = (m * s + v) * dx(i)
+                    W(i) = (m * g1 + v) * dx(i)
                     'calcolo di Sai
                     SA(i) = 0.001 * hwm * dx(i)
                     'calcolo di Ui
@@ -412,7 +409,7 @@ err_salva:
                     'calcolo di linea Li
                     l(i) = Int(dx(i) / Math.Cos(teta(i)))
                     'calcolo di Wi
-                    W(i) = (m * s + v) * dx(i)
+                    W(i) = (m * g1 + v) * dx(i)
                     'calcolo di Sai
                     SA(i) = 0.001 * hwm * dx(i)
                     'calcolo di Ui
@@ -435,14 +432,14 @@ err_salva:
                     fs(i) = (W(i) + SA(i)) * Math.Sin(teta(i)) + SS(i) * Math.Cos(teta(i))
                     DEN = DEN + fs(i)
                 End If
-                '//completo di Bishop
+                '//Metodo di Janbu
                 If metodo = 3 Then
                     'calcolo di Dxi
                     dx(i) = Int(f)
                     'calcolo di linea Li
                     l(i) = Int(dx(i) / Math.Cos(teta(i)))
                     'calcolo di Wi
-                    W(i) = (m * s + v) * dx(i)
+                    W(i) = (m * g1 + v) * dx(i)
                     'calcolo di Sai
                     SA(i) = 0.001 * hwm * dx(i)
                     'calcolo di Ui
@@ -463,14 +460,14 @@ err_salva:
                     fs(i) = (q(i) * Math.Sin(teta(i)) + SS(i))
                     DEN = DEN + fs(i)
                 End If
-                '//Metodo generalizzato di Sarma
+                '//Metodo di Espinoza unificato
                 If metodo = 4 Then
                     'calcolo di Dxi
                     dx(i) = Int(f)
                     'calcolo di linea Li
                     l(i) = Int(dx(i) / Math.Cos(teta(i)))
                     'calcolo di Wi
-                    W(i) = (m * s + v) * dx(i)
+                    W(i) = (m * g1 + v) * dx(i)
                     'calcolo di Sai
                     SA(i) = 0.001 * hwm * dx(i)
                     'calcolo di Ui
@@ -498,8 +495,8 @@ err_salva:
             gn = NUM / DEN
             '//calcolo del coeff. sicurezza
             CS = NUM / DEN
-            ' Janbu (metodo 1) never reads g0, so its second pass repeats the first and the loop
-            ' exits there. Bishop and Sarma feed the previous ratio back through g0.
+            ' Fellenius (metodo 1) never reads g0, so its second pass repeats the first and the
+            ' loop exits there. The other methods feed the previous ratio back through g0.
             If Math.Abs(gn - g0) > 0.001 Then
                 g0 = gn
             Else

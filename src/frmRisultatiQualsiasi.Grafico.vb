@@ -220,66 +220,66 @@ Partial Friend Class frmRisultatiQualsiasi
         Dim PenN As New Pen(Color.Black, 1)
 
         ' Font sizes are divided by the scale so text keeps the same on-screen size at any zoom.
-        Dim m As New Drawing.Font("Arial", 10 / ScalaFattore)
-        Dim q As New Drawing.Font("Arial", 8 / ScalaFattore)
+        Dim fontTesto As New Drawing.Font("Arial", 10 / ScalaFattore)
+        Dim fontGrigliaInterna As New Drawing.Font("Arial", 8 / ScalaFattore)
         Dim fontConci As New Drawing.Font("Arial", 8 / ScalaFattore)
-        Dim w As New SolidBrush(Color.Black)
-        Dim c As New SolidBrush(Color.Blue)
+        Dim myBrushNeroTesto As New SolidBrush(Color.Black)
+        Dim myBrushTestoFalda As New SolidBrush(Color.Blue)
         Dim dimensioniTesto As New SizeF
 
-        Dim i As Single
+        Dim da As Single
 
         gr.DrawRectangle(Pens.Black, 0, 0, MX, MZ)
 
         ' The 200 grid applies when either side is at least 5000 and the 100 grid when both sides
         ' are below 5000.
         If MX >= 5000 Or MZ >= 5000 Then
-            i = 200
-            While i <= (MZ - 200)
-                gr.DrawLine(PenMin, 0, i, MX, i)
-                i = i + 200
+            da = 200
+            While da <= (MZ - 200)
+                gr.DrawLine(PenMin, 0, da, MX, da)
+                da = da + 200
             End While
-            i = 200
-            While i <= (MX - 200)
-                gr.DrawLine(PenMin, i, 0, i, MZ)
-                i = i + 200
+            da = 200
+            While da <= (MX - 200)
+                gr.DrawLine(PenMin, da, 0, da, MZ)
+                da = da + 200
             End While
-            dimensioniTesto = gr.MeasureString("box X " & MX, q)
-            gr.DrawString("box X " & MX, q, w, MX - dimensioniTesto.Width, 0)
-            dimensioniTesto = gr.MeasureString("box Z " & MZ & "  ", q)
-            gr.DrawString("box Z " & MZ & "  ", q, w, 0, MZ - dimensioniTesto.Height)
-            dimensioniTesto = gr.MeasureString("Griglia 200x200 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", q)
-            gr.DrawString("Griglia 200x200 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", q, w, MX - dimensioniTesto.Width, MZ - dimensioniTesto.Height)
+            dimensioniTesto = gr.MeasureString("box X " & MX, fontGrigliaInterna)
+            gr.DrawString("box X " & MX, fontGrigliaInterna, myBrushNeroTesto, MX - dimensioniTesto.Width, 0)
+            dimensioniTesto = gr.MeasureString("box Z " & MZ & "  ", fontGrigliaInterna)
+            gr.DrawString("box Z " & MZ & "  ", fontGrigliaInterna, myBrushNeroTesto, 0, MZ - dimensioniTesto.Height)
+            dimensioniTesto = gr.MeasureString("Griglia 200x200 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", fontGrigliaInterna)
+            gr.DrawString("Griglia 200x200 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", fontGrigliaInterna, myBrushNeroTesto, MX - dimensioniTesto.Width, MZ - dimensioniTesto.Height)
         End If
 
         If MX < 5000 And MZ < 5000 Then
-            i = 100
-            While i <= (MZ - 100)
-                gr.DrawLine(PenMin, 0, i, MX, i)
-                i = i + 100
+            da = 100
+            While da <= (MZ - 100)
+                gr.DrawLine(PenMin, 0, da, MX, da)
+                da = da + 100
             End While
-            i = 100
-            While i <= (MX - 100)
-                gr.DrawLine(PenMin, i, 0, i, MZ)
-                i = i + 100
+            da = 100
+            While da <= (MX - 100)
+                gr.DrawLine(PenMin, da, 0, da, MZ)
+                da = da + 100
             End While
-            dimensioniTesto = gr.MeasureString("box X " & MX, q)
-            gr.DrawString("box X " & MX, q, w, MX - dimensioniTesto.Width, 0)
-            dimensioniTesto = gr.MeasureString("box Z " & MZ & "  ", q)
-            gr.DrawString("box Z " & MZ & "  ", q, w, 0, MZ - dimensioniTesto.Height)
-            dimensioniTesto = gr.MeasureString("Griglia 100x100 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", q)
-            gr.DrawString("Griglia 100x100 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", q, w, MX - dimensioniTesto.Width, MZ - dimensioniTesto.Height)
+            dimensioniTesto = gr.MeasureString("box X " & MX, fontGrigliaInterna)
+            gr.DrawString("box X " & MX, fontGrigliaInterna, myBrushNeroTesto, MX - dimensioniTesto.Width, 0)
+            dimensioniTesto = gr.MeasureString("box Z " & MZ & "  ", fontGrigliaInterna)
+            gr.DrawString("box Z " & MZ & "  ", fontGrigliaInterna, myBrushNeroTesto, 0, MZ - dimensioniTesto.Height)
+            dimensioniTesto = gr.MeasureString("Griglia 100x100 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", fontGrigliaInterna)
+            gr.DrawString("Griglia 100x100 / Valori: ag=" & ag & "g - Kh=" & Kh & "g ", fontGrigliaInterna, myBrushNeroTesto, MX - dimensioniTesto.Width, MZ - dimensioniTesto.Height)
         End If
 
         ' Layer numbers sit at the left edge, at mid-depth of each layer at section 1.
-        If psp(1) > 0 Then gr.DrawString(" 1", m, w, 0, zs1(1) / 2)
-        If psp(2) > 0 Then gr.DrawString(" 2", m, w, 0, (zs2(1) + zs1(1)) / 2)
-        If psp(3) > 0 Then gr.DrawString(" 3", m, w, 0, (zs3(1) + zs2(1)) / 2)
-        If psp(4) > 0 Then gr.DrawString(" 4", m, w, 0, (zs4(1) + zs3(1)) / 2)
-        If psp(5) > 0 Then gr.DrawString(" 5", m, w, 0, (zs5(1) + zs4(1)) / 2)
-        If psp(6) > 0 Then gr.DrawString(" 6", m, w, 0, (zs6(1) + zs5(1)) / 2)
+        If psp(1) > 0 Then gr.DrawString(" 1", fontTesto, myBrushNeroTesto, 0, zs1(1) / 2)
+        If psp(2) > 0 Then gr.DrawString(" 2", fontTesto, myBrushNeroTesto, 0, (zs2(1) + zs1(1)) / 2)
+        If psp(3) > 0 Then gr.DrawString(" 3", fontTesto, myBrushNeroTesto, 0, (zs3(1) + zs2(1)) / 2)
+        If psp(4) > 0 Then gr.DrawString(" 4", fontTesto, myBrushNeroTesto, 0, (zs4(1) + zs3(1)) / 2)
+        If psp(5) > 0 Then gr.DrawString(" 5", fontTesto, myBrushNeroTesto, 0, (zs5(1) + zs4(1)) / 2)
+        If psp(6) > 0 Then gr.DrawString(" 6", fontTesto, myBrushNeroTesto, 0, (zs6(1) + zs5(1)) / 2)
         ' The water label is drawn only when the water table at section 1 lies inside the box.
-        If zu(1) < MZ Then gr.DrawString(" Falda", q, c, 0, zu(1))
+        If zu(1) < MZ Then gr.DrawString(" Falda", fontGrigliaInterna, myBrushTestoFalda, 0, zu(1))
 
         For j = 1 To n
             gr.DrawLine(Pens.Black, X(j), za(j), X(j), zb(j))
@@ -308,17 +308,17 @@ Partial Friend Class frmRisultatiQualsiasi
         If cont < n Then
             gr.DrawLine(Pens.Magenta, X(cont), za(cont), X(cont), zb(cont))
             gr.DrawLine(Pens.Magenta, X(cont + 1), za(cont + 1), X(cont + 1), zb(cont + 1))
-            gr.DrawString(cont, fontConci, w, X(cont), zb(cont))
-            gr.DrawString(cont + 1, fontConci, w, X(cont + 1), zb(cont + 1))
+            gr.DrawString(cont, fontConci, myBrushNeroTesto, X(cont), zb(cont))
+            gr.DrawString(cont + 1, fontConci, myBrushNeroTesto, X(cont + 1), zb(cont + 1))
         End If
 
         If cont = n Then
             gr.DrawLine(PenN, X(cont), za(cont), X(cont), zb(cont))
-            gr.DrawString(cont, fontConci, w, X(cont), zb(cont))
+            gr.DrawString(cont, fontConci, myBrushNeroTesto, X(cont), zb(cont))
         End If
 
         PenF.Dispose() : PenZ.Dispose() : PenZ2.Dispose()
-        PenMin.Dispose() : PenN.Dispose() : m.Dispose() : q.Dispose() : fontConci.Dispose() : w.Dispose() : c.Dispose()
+        PenMin.Dispose() : PenN.Dispose() : fontTesto.Dispose() : fontGrigliaInterna.Dispose() : fontConci.Dispose() : myBrushNeroTesto.Dispose() : myBrushTestoFalda.Dispose()
 
         Exit Sub
 Msg:

@@ -295,7 +295,7 @@ err_cmdImpostaStampante_Click:
         Dim X1image As Single
         Dim X2image As Single
         Dim scale As Single
-        Dim L1 As Int16
+        Dim sez As Int16
         Dim L3 As Int16
         Dim Y As Single
         Dim fnt As Font
@@ -381,20 +381,20 @@ err_cmdImpostaStampante_Click:
         Loop While Y < MZ
 
         'Mostra gli sviluppi dei profili dol terreno
-        For L1 = 1 To n - 1
-            If UltimoStrato >= 1 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs1(L1), X(L1 + 1), zs1(L1 + 1))
-            If UltimoStrato >= 2 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs2(L1), X(L1 + 1), zs2(L1 + 1))
-            If UltimoStrato >= 3 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs3(L1), X(L1 + 1), zs3(L1 + 1))
-            If UltimoStrato >= 4 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs4(L1), X(L1 + 1), zs4(L1 + 1))
-            If UltimoStrato >= 5 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs5(L1), X(L1 + 1), zs5(L1 + 1))
-            If UltimoStrato = 6 Then e.Graphics.DrawLine(Pens.Black, X(L1), zs6(L1), X(L1 + 1), zs6(L1 + 1))
+        For sez = 1 To n - 1
+            If UltimoStrato >= 1 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs1(sez), X(sez + 1), zs1(sez + 1))
+            If UltimoStrato >= 2 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs2(sez), X(sez + 1), zs2(sez + 1))
+            If UltimoStrato >= 3 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs3(sez), X(sez + 1), zs3(sez + 1))
+            If UltimoStrato >= 4 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs4(sez), X(sez + 1), zs4(sez + 1))
+            If UltimoStrato >= 5 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs5(sez), X(sez + 1), zs5(sez + 1))
+            If UltimoStrato = 6 Then e.Graphics.DrawLine(Pens.Black, X(sez), zs6(sez), X(sez + 1), zs6(sez + 1))
             ' Surcharge is drawn as a band 50 units high just above the ground profile, on every
             ' segment whose start point has qq > 0.
-            If qq(L1) > 0 Then e.Graphics.FillRectangle(Brushes.Maroon, X(L1), za(L1) - 50, X(L1 + 1) - X(L1), 50)
-            e.Graphics.DrawLine(mgr, X(L1), zu(L1), X(L1 + 1), zu(L1 + 1))
-            e.Graphics.DrawLine(mr, X(L1), zb(L1), X(L1 + 1), zb(L1 + 1))
-            e.Graphics.DrawLine(mg, X(L1), za(L1), X(L1 + 1), za(L1 + 1))
-        Next L1
+            If qq(sez) > 0 Then e.Graphics.FillRectangle(Brushes.Maroon, X(sez), za(sez) - 50, X(sez + 1) - X(sez), 50)
+            e.Graphics.DrawLine(mgr, X(sez), zu(sez), X(sez + 1), zu(sez + 1))
+            e.Graphics.DrawLine(mr, X(sez), zb(sez), X(sez + 1), zb(sez + 1))
+            e.Graphics.DrawLine(mg, X(sez), za(sez), X(sez + 1), za(sez + 1))
+        Next sez
 
         'scrive i valori sugli assi X e Z e i dati generali come coeff.riduzione e resistenza e GdL
         size = e.Graphics.MeasureString("> X " & MX, fnt)
