@@ -75,15 +75,11 @@ Option Explicit On
 	Dim sezione As Short
 	Dim pagina As Short
 	Dim ModificaDisegno As Boolean
-	''' <summary>
-	''' In VB.NET every name in a Dim list takes the trailing As type, so j, i and cont are all
-	''' Short (at most 32767).
-	''' </summary>
 	Dim j, i, cont As Short
 	Dim NUM, DEN As Single
 	''' <summary>
-	''' Each bound is the upper index. The 299 arrays hold 300 values (0 to 299), fcal and ccal hold
-	''' 301 (0 to 300), and zs holds 7 (0 to 6). All are Single.
+	''' Each bound is the upper index. The per-slice arrays hold 300 values (0 to 299), fcal and ccal
+	''' hold 301 (0 to 300), and zs holds 7 (0 to 6). All are Single.
 	''' </summary>
 	Dim hw(Nsezioni - 1), teta(Nsezioni - 1), fr(Nsezioni - 1), fs(Nsezioni - 1), u(Nsezioni - 1), hm(Nsezioni - 1), W(Nsezioni - 1), SA(Nsezioni - 1), UU(Nsezioni - 1), TC(Nsezioni - 1), SS(Nsezioni - 1), ma(Nsezioni - 1), dx(Nsezioni - 1), l(Nsezioni - 1), zs(strati), fcal(Nsezioni), ccal(Nsezioni) As Single
 	Dim Xmin, Zmin, Xmax, Zmax, dimX, dimZ As Single
