@@ -53,7 +53,7 @@ Friend Class frmHelpElenco0
       If Retval = SE_ERR_NOASSOC Then
         MsgBox("ATTENZIONE: in questo sistema non è installato Excel, Apertura annullata ")
       Else
-        Retval = MsgBox("ERRORE: n. " & CStr(Retval) & " - " & msg, MsgBoxStyle.Critical, "ApriXLS")
+        MsgBox("ERRORE: n. " & CStr(Retval) & " - " & msg, MsgBoxStyle.Critical, "ApriXLS")
       End If
     End If
     Exit Sub
