@@ -5,11 +5,10 @@ Partial Friend Class frmRisultatiCircolare
 
     Private Sub CalcoloStabilità()
         On Error GoTo gesterrore
-        Dim ttt(), fcs() As Single
+        Dim ttt() As Single
         Dim b, cRid, hc, Y, nn, Fs_new, Fs_old As Single
         Dim u1, u2, g1, qq1 As Single
         ReDim ttt(n - 1)
-        ReDim fcs(n - 1)
         Fs_old = 1
         '-----CALCOLO DEL COEFFICIENTE DI SICUREZZA
 Iterazione:

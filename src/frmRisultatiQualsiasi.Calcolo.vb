@@ -273,10 +273,9 @@ err_salva:
         Dim p As Single
         Dim punto As Short
         Dim ips, ipsx As Short
-        Dim psppali(), q() As Single
-        ' q and psppali are sized n - 1 to match slices 1 to n - 1, one per pair of adjacent
-        ' sections.
-        ReDim q(n - 1), psppali(n - 1)
+        Dim q() As Single
+        ' q is sized n - 1 to match slices 1 to n - 1, one per pair of adjacent sections.
+        ReDim q(n - 1)
         g0 = 1
         ' Repeats the whole pass over slices until two successive ratios NUM/DEN differ by no more
         ' than 0.001. The loop exits only through that test or through the error handler. Example:
