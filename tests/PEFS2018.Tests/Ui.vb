@@ -15,21 +15,42 @@ Public NotInheritable Class Ui
     Private Shared Sub Start()
         If host IsNot Nothing Then Return
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim t As New Thread(
             Sub()
-                Dim control As New Control()
-                Dim handle = control.Handle
-                Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-                AddHandler timer.Tick, AddressOf Answer
-                timer.Start()
-                host = control
+                Try
+                    Dim control As New Control()
+                    Dim handle = control.Handle
+                    Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+                    AddHandler timer.Tick, AddressOf Answer
+                    timer.Start()
+                    host = control
+                Catch ex As Exception
+                    failure = ex
+                End Try
                 ready.Set()
-                Application.Run()
+                If host IsNot Nothing Then Application.Run()
             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New Exception("the UI thread did not start: " & failure.Message, failure)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() [Stop](t)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the forms and ends the UI thread before the test domain unloads: Mono unloads it by
+    ''' aborting its threads, and a form aborted while it paints can hang or crash the test host.
+    ''' </summary>
+    Private Shared Sub [Stop](ByVal thread As Thread)
+        host.Invoke(Sub()
+                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                            f.Dispose()
+                        Next
+                        Application.ExitThread()
+                    End Sub)
+        thread.Join(TimeSpan.FromSeconds(30))
     End Sub
 
     ''' <summary>Runs the action on the UI thread and waits for it to end.</summary>
