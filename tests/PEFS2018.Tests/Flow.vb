@@ -4,7 +4,11 @@
 ''' </summary>
 Public Module Flow
 
-    ''' <summary>The program's folder, where it writes its report pages.</summary>
+    ''' <summary>
+    ''' The program's folder, where it writes its report pages; the tests save their files here too,
+    ''' as the file dialogs then open here: Mono's lists a crowded folder such as /tmp in a view too
+    ''' wide for the X server.
+    ''' </summary>
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
 
     Public Function Page(ByVal name As String) As String

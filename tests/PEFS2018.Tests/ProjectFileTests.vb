@@ -1,6 +1,6 @@
 ''' <summary>File > Salva, Salva con nome and Apri: the .pef project file.</summary>
 Public Class ProjectFileTests
-    Private ReadOnly pef As String = Path.Combine(Path.GetTempPath(), "pefs-test.pef")
+    Private ReadOnly pef As String = Path.Combine(Flow.Folder, "pefs-test.pef")
 
     <Fact>
     Public Sub SaveThenOpenGivesBackTheSameValues()

@@ -156,7 +156,7 @@ Public Class RisultatiCircolareTests
     <Fact>
     Public Sub ReportSaveWritesAllPages()
         CircularSlope()
-        Dim report = Path.Combine(Path.GetTempPath(), "pefs-report.txt")
+        Dim report = Path.Combine(Flow.Folder, "pefs-report.txt")
         File.Delete(report)
         Ui.Expect(Ui.ChooseFile(report))
         Ui.Run(Sub() Ui.Forms.frmRisultatiCircolare.cmdSalva.PerformClick())
