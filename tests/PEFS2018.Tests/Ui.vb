@@ -41,7 +41,7 @@ Public NotInheritable Class Ui
 
     ''' <summary>
     ''' Closes the forms and ends the UI thread before the test domain unloads: Mono unloads it by
-    ''' aborting its threads, and a form aborted while it paints can hang or crash the test host.
+    ''' aborting its threads, and the unload could hang when it aborted a form while it painted.
     ''' </summary>
     Private Shared Sub [Stop](ByVal thread As Thread)
         host.Invoke(Sub()
