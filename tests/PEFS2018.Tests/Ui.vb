@@ -44,12 +44,12 @@ Public NotInheritable Class Ui
     ''' aborting its threads, and the unload could hang when it aborted a form while it painted.
     ''' </summary>
     Private Shared Sub [Stop](ByVal thread As Thread)
-        host.Invoke(Sub()
-                        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                            f.Dispose()
-                        Next
-                        Application.ExitThread()
-                    End Sub)
+        host.BeginInvoke(Sub()
+                             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                 f.Dispose()
+                             Next
+                             Application.ExitThread()
+                         End Sub)
         thread.Join(TimeSpan.FromSeconds(30))
     End Sub
 
